@@ -1,0 +1,51 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents buPreviousBook As System.Windows.Forms.Button
+    Friend WithEvents buFirstBook As System.Windows.Forms.Button
+    Friend WithEvents lvBook As ZenviTro.ListViewDrawed
+    Friend WithEvents lblBook As System.Windows.Forms.Label
+    Friend WithEvents buLoadBook As System.Windows.Forms.Button
+    Friend WithEvents buChangePwd As System.Windows.Forms.Button
+    Friend WithEvents buAddBook As System.Windows.Forms.Button
+    Friend WithEvents buSaveBook As System.Windows.Forms.Button
+    Friend WithEvents buDelBook As System.Windows.Forms.Button
+    Friend WithEvents buLastList As System.Windows.Forms.Button
+    Friend WithEvents buNextList As System.Windows.Forms.Button
+    Friend WithEvents buPreviousList As System.Windows.Forms.Button
+    Friend WithEvents buFirstList As System.Windows.Forms.Button
+    Friend WithEvents lblList As System.Windows.Forms.Label
+    Friend WithEvents buLoadList As System.Windows.Forms.Button
+    Friend WithEvents gbList As System.Windows.Forms.GroupBox
+    Friend WithEvents buAddAllAddr As System.Windows.Forms.Button
+    Friend WithEvents buAddAddr As System.Windows.Forms.Button
+    Friend WithEvents buDelAddr As System.Windows.Forms.Button
+    Friend WithEvents buDelAllAddr As System.Windows.Forms.Button
+    Friend WithEvents gbNoContidos As System.Windows.Forms.GroupBox
+    Friend WithEvents lvBookNoContenidos As ZenviTro.ListViewDrawed
+    Friend WithEvents gbContidos As System.Windows.Forms.GroupBox
+    Friend WithEvents lvBookContenidos As ZenviTro.ListViewDrawed
+    Friend WithEvents buAddList As System.Windows.Forms.Button
+    Friend WithEvents buSaveList As System.Windows.Forms.Button
+    Friend WithEvents buDelList As System.Windows.Forms.Button
+    Friend WithEvents txNameList As System.Windows.Forms.TextBox
+    Friend WithEvents lblNameList As System.Windows.Forms.Label
+    Friend WithEvents lvList As ZenviTro.ListViewDrawed
+    Friend WithEvents pnSMSNormales As System.Windows.Forms.Panel
+    Friend WithEvents lblHistoric As System.Windows.Forms.Label
+    Friend WithEvents buLoadHistoric As System.Windows.Forms.Button
+    Friend WithEvents buLastHistoric As System.Windows.Forms.Button
+    Friend WithEvents buNextHistoric As System.Windows.Forms.Button
+    Friend WithEvents buPreviousHistoric As System.Windows.Forms.Button
+    Friend WithEvents buFirstHistoric As System.Windows.Forms.Button
+    Friend WithEvents pnSMSMasivos As System.Windows.Forms.Panel
+    Friend WithEvents lblHistoricMassive As System.Windows.Forms.Label
+    Friend WithEvents buLoadHistoricMassive As System.Windows.Forms.Button
+    Friend WithEvents buLastHistoricMassive As System.Windows.Forms.Button
+    Friend WithEvents buNextHistoricMassive As System.Windows.Forms.Button
+    Friend WithEvents buPreviousHistoricMassive As System.Windows.Forms.Button
+    Friend WithEvents buFirstHistoricMassive As System.Windows.Forms.Button
+    Friend WithEvents rbSMSNormales_NC As System.Windows.Forms.RadioButton
+    Friend WithEvents rbSMSMasivos_NC As System.Windows.Forms.RadioButton
+    Friend WithEvents lblIdioma As System.Windows.Forms.Label
+End Class

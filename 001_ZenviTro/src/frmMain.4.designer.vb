@@ -1,0 +1,57 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cbIdioma As System.Windows.Forms.ComboBox
+    Friend WithEvents imFolders As System.Windows.Forms.ImageList
+    Friend WithEvents imFilesImages As System.Windows.Forms.ImageList
+    Friend WithEvents pbDisponesDe As System.Windows.Forms.PictureBox
+    Friend WithEvents gbImages As System.Windows.Forms.GroupBox
+    Friend WithEvents cbImageDimensions As System.Windows.Forms.ComboBox
+    Friend WithEvents lblDimensions As System.Windows.Forms.Label
+    Friend WithEvents pnPreferencesImages As System.Windows.Forms.Panel
+    Friend WithEvents txImageWidth As System.Windows.Forms.TextBox
+    Friend WithEvents tbImageQuality As System.Windows.Forms.TrackBar
+    Friend WithEvents txImageHeight As System.Windows.Forms.TextBox
+    Friend WithEvents lblCalidadImage As System.Windows.Forms.Label
+    Friend WithEvents lblXImages As System.Windows.Forms.Label
+    Friend WithEvents cbImageFormat As System.Windows.Forms.ComboBox
+    Friend WithEvents lblPixeles As System.Windows.Forms.Label
+    Friend WithEvents lblFormatImage As System.Windows.Forms.Label
+    Friend WithEvents rbImageReDimensions As System.Windows.Forms.RadioButton
+    Friend WithEvents rbImageOriginal As System.Windows.Forms.RadioButton
+    Friend WithEvents imFilesSounds As System.Windows.Forms.ImageList
+    Friend WithEvents wbIntegracionWEB As System.Windows.Forms.WebBrowser
+    Friend WithEvents pnContactos As System.Windows.Forms.Panel
+    Friend WithEvents rbListasDistribucion_NC As System.Windows.Forms.RadioButton
+    Friend WithEvents rbContactos_NC As System.Windows.Forms.RadioButton
+    Friend WithEvents pnListasDistribucion As System.Windows.Forms.Panel
+    Friend WithEvents pbHelpEnviarSMS As System.Windows.Forms.PictureBox
+    Friend WithEvents pbHelpContactos As System.Windows.Forms.PictureBox
+    Friend WithEvents buImportData As System.Windows.Forms.Button
+    Friend WithEvents buExportData As System.Windows.Forms.Button
+    Friend WithEvents sfdExportData As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents rbShowHistoricSMS_NC As System.Windows.Forms.RadioButton
+    Friend WithEvents rbShowSendSMS_NC As System.Windows.Forms.RadioButton
+    Friend WithEvents tcPageSendSMS As System.Windows.Forms.TabControl
+    Friend WithEvents tpSendSMS As System.Windows.Forms.TabPage
+    Friend WithEvents tpHistoricSMS As System.Windows.Forms.TabPage
+    Friend WithEvents pnGrayEnviarSMS As System.Windows.Forms.Panel
+    Friend WithEvents pnGrayContactos As System.Windows.Forms.Panel
+    Friend WithEvents imFilesGames As System.Windows.Forms.ImageList
+    Friend WithEvents gbPassword As System.Windows.Forms.GroupBox
+    Friend WithEvents lblActualPass As System.Windows.Forms.Label
+    Friend WithEvents txActualPass As System.Windows.Forms.TextBox
+    Friend WithEvents gbRemitente As System.Windows.Forms.GroupBox
+    Friend WithEvents lblNewDefaultFrom As System.Windows.Forms.Label
+    Friend WithEvents txNewDefaultFrom As System.Windows.Forms.TextBox
+    Friend WithEvents txDefaultFrom As System.Windows.Forms.TextBox
+    Friend WithEvents buChangeDefaultFrom As System.Windows.Forms.Button
+    Friend WithEvents lblDefaultFrom As System.Windows.Forms.Label
+    Friend WithEvents lblReNewPass As System.Windows.Forms.Label
+    Friend WithEvents txReNewPass As System.Windows.Forms.TextBox
+    Friend WithEvents lblNewPass As System.Windows.Forms.Label
+    Friend WithEvents txNewPass As System.Windows.Forms.TextBox
+    Friend WithEvents pnGrayPreferencias As System.Windows.Forms.Panel
+    Friend WithEvents pbHelpPreferencias As System.Windows.Forms.PictureBox
+    Friend WithEvents buLimpiarToSend As System.Windows.Forms.Button
+End Class

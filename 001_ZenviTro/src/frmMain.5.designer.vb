@@ -1,0 +1,54 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rtxDestinatariosToSend As System.Windows.Forms.RichTextBox
+    Friend WithEvents buExportarSMS As System.Windows.Forms.Button
+    Friend WithEvents slvHistoricMassive As ZenviTro.SpecialListView
+    Friend WithEvents slvHistoric As ZenviTro.SpecialListView
+    Friend WithEvents pnOnlyForBorderInHistoric As System.Windows.Forms.Panel
+    Friend WithEvents pnOnlyForBorderInHistoricMassive As System.Windows.Forms.Panel
+    Friend WithEvents txNumberSMSToSend As System.Windows.Forms.TextBox
+    Friend WithEvents lblNumberSMSToSend As System.Windows.Forms.Label
+    Friend WithEvents prbExportSMS As System.Windows.Forms.ProgressBar
+    Friend WithEvents gbPreferencesEnviarSMS As System.Windows.Forms.GroupBox
+    Friend WithEvents chkDividePalabras As System.Windows.Forms.CheckBox
+    Friend WithEvents gbPreferencesApp As System.Windows.Forms.GroupBox
+    Friend WithEvents lblNumSMSHistorics As System.Windows.Forms.Label
+    Friend WithEvents nupSMSHistorics As System.Windows.Forms.NumericUpDown
+    Friend WithEvents chkShowNext As System.Windows.Forms.CheckBox
+    Friend WithEvents pnPreferencesWhenShowNext As System.Windows.Forms.Panel
+    Friend WithEvents cbWhenShowNextOther As System.Windows.Forms.ComboBox
+    Friend WithEvents rbWhenShowNextOther As System.Windows.Forms.RadioButton
+    Friend WithEvents rbWhenShowNextEnumerate As System.Windows.Forms.RadioButton
+    Friend WithEvents pnWhenShowNextEnumerate As System.Windows.Forms.Panel
+    Friend WithEvents rbWhenShowNextEnumerateBegin As System.Windows.Forms.RadioButton
+    Friend WithEvents rbWhenShowNextEnumerateEnd As System.Windows.Forms.RadioButton
+    Friend WithEvents cbWhenShowNextEnumerateBegin As System.Windows.Forms.ComboBox
+    Friend WithEvents lblWhenShowNextEnumerateSMS As System.Windows.Forms.Label
+    Friend WithEvents cbWhenShowNextEnumerateEnd As System.Windows.Forms.ComboBox
+    Friend WithEvents lblWhenShowNextEnumerateSMSs As System.Windows.Forms.Label
+    Friend WithEvents cbWhenShowNextEnumerateSeparator As System.Windows.Forms.ComboBox
+    Friend WithEvents txFilterSMS As System.Windows.Forms.TextBox
+    Friend WithEvents cbFilterSMS As System.Windows.Forms.ComboBox
+    Friend WithEvents lblContainSMS As System.Windows.Forms.Label
+    Friend WithEvents chkWorkInLocal As System.Windows.Forms.CheckBox
+    Friend WithEvents cbSortSMS As System.Windows.Forms.ComboBox
+    Friend WithEvents lblSortSMS As System.Windows.Forms.Label
+    Friend WithEvents rbSortSMSAscendent As System.Windows.Forms.RadioButton
+    Friend WithEvents rbSortSMSDescendent As System.Windows.Forms.RadioButton
+    Friend WithEvents lblMaxCalidadImage As System.Windows.Forms.Label
+    Friend WithEvents lblMinCalidadImage As System.Windows.Forms.Label
+    Friend WithEvents tpMultimedia As System.Windows.Forms.TabPage
+    Friend WithEvents pnGrayMultimedia As System.Windows.Forms.Panel
+    Friend WithEvents lblDestinatariosMultimedia As System.Windows.Forms.Label
+    Friend WithEvents txCaracteresMultimedia As System.Windows.Forms.TextBox
+    Friend WithEvents lblCarateresRestantesMultimedia As System.Windows.Forms.Label
+    Friend WithEvents txTextMultimedia As System.Windows.Forms.TextBox
+    Friend WithEvents lblTextoMultimedia As System.Windows.Forms.Label
+    Friend WithEvents buSendMultimedia As System.Windows.Forms.Button
+    Friend WithEvents gbAddressBookMultimedia As System.Windows.Forms.GroupBox
+    Friend WithEvents buLoadBookMultimedia As System.Windows.Forms.Button
+    Friend WithEvents buAddMultimedia As System.Windows.Forms.Button
+    Friend WithEvents lvBookMultimedia As ZenviTro.ListViewDrawed
+    Friend WithEvents txRemiteMultimedia As System.Windows.Forms.TextBox
+End Class
