@@ -61,7 +61,7 @@ Public Class UtilsSMS
     ''' </summary>
     Public Shared Function GetSMS(bLocal As Boolean, ByRef iStart As Int32, iMaxShow As Int32, iTypeFilterSMS As UtilsSMS.eTypeFilterSMS, strValueFilter As String, iSortSMS As TorsaNix.Globals.eSortType, ByRef iTotal As Int32, bDescendent As Boolean) As List(Of TorsaNix.SMS)
         ' A negative sort value falls back to sorting by send date.
-        If iSortSMS < 0 Then iSortSMS = TorsaNix.Globals.eSortType.DateSend
+        If iSortSMS < 0 Then iSortSMS = TorsaNix.Globals.eSortType.DateTime
 
         Dim fltrSMS As FilterXML = GetSMSFilter(iTypeFilterSMS, strValueFilter)
         Dim iterator As System.Xml.XPath.XPathNodeIterator = Nothing
@@ -72,7 +72,7 @@ Public Class UtilsSMS
 
         ' With no filter and the default date sort, the service pages by itself, so only the
         ' requested slice is fetched. For example, iStart 20 and iMaxShow 10 ask for 20 to 29.
-        If (Not bLocal) AndAlso fltrSMS Is Nothing AndAlso iSortSMS = TorsaNix.Globals.eSortType.DateSend Then
+        If (Not bLocal) AndAlso fltrSMS Is Nothing AndAlso iSortSMS = TorsaNix.Globals.eSortType.DateTime Then
             'La manera + sencilla de obtener los SMS sin modificar los parámetros...
             prtSMS.Execute(iStart, iMaxShow, iStart + iMaxShow - 1, "ENVIO", True)
             iTotal = prtSMS.nMsgs
@@ -97,7 +97,7 @@ Public Class UtilsSMS
         ' Keeps the previous settings before the cache is replaced, to decide below whether paging
         ' restarts.
         Dim fltrOld As FilterXML = Nothing
-        Dim iSortOld As TorsaNix.Globals.eSortType = TorsaNix.Globals.eSortType.DateSend
+        Dim iSortOld As TorsaNix.Globals.eSortType = TorsaNix.Globals.eSortType.DateTime
         Dim bDescOld As Boolean = False
         If Globals.lColSMS IsNot Nothing Then 'Guardamos los datos antiguos
             fltrOld = Globals.lColSMS.Filter
@@ -131,7 +131,7 @@ Public Class UtilsSMS
         End While
 
         ' Date order is kept as returned. Other keys are sorted, then reversed for descending.
-        If iSortSMS <> TorsaNix.Globals.eSortType.DateSend Then
+        If iSortSMS <> TorsaNix.Globals.eSortType.DateTime Then
             Globals.lColSMS.Col.Sort()
             If bDescendent Then Globals.lColSMS.Col.Reverse()
         End If

@@ -510,7 +510,7 @@ Module Utils
 
 #Region "Textos"
 
-  Public Function ReplaceTokens(ByVal strText As String, ByVal params As Object()) As String
+  Public Function ReplaceTokens(ByVal strText As String, ByVal ParamArray params As Object()) As String
     Dim strRes As String = strText
     If params IsNot Nothing AndAlso strText IsNot Nothing Then
       Dim strParam As String
@@ -804,13 +804,13 @@ Module Utils
 
     Try
       Select Case valid.Update
-        Case TorsaNix.sms_Login.StateNewUpdate.NotNeed, TorsaNix.sms_Login.StateNewUpdate.Error_
+        Case TorsaNix.sms_Login.StateNewUpdate.NotRequired, TorsaNix.sms_Login.StateNewUpdate.Unknown
           Exit Sub
 
-        Case TorsaNix.sms_Login.StateNewUpdate.Update
+        Case TorsaNix.sms_Login.StateNewUpdate.Should
           If MsgBox(My.Resources.Messages.Application_should_update, MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.No Then Exit Sub
 
-        Case TorsaNix.sms_Login.StateNewUpdate.MustUpdate
+        Case TorsaNix.sms_Login.StateNewUpdate.Must
           ' MustUpdate only informs the user; execution falls through and opens the URL without
           ' asking.
           ShowExclamation(My.Resources.Messages.Application_must_update)

@@ -226,6 +226,15 @@ Public Class frmGeneric
         End If
     End Sub
 
+    Private Sub pbCabeceira_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.Button <> Windows.Forms.MouseButtons.Left Then : Return
+        End If
+        If bAllowResize AndAlso e.X >= sender.Width - 2 Then
+            ptLast = New Point(Me.Location.X + Me.Width - Cursor.Position.X, Me.Location.Y + Me.Height - Cursor.Position.Y)
+        Else : Me.MouseMoveForm(sender, e)
+        End If
+    End Sub
+
     Private Sub pbCabeceira_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbCabeceira.MouseUp
         Me.Cursor = Cursors.Default
         ptLast = Nothing
@@ -241,6 +250,12 @@ Public Class frmGeneric
         If ptLast = Nothing Or Not Utils.SimulateFormWithBorder() Then : Return
         End If
         Me.Size = New Size(Cursor.Position.X + ptLast.X - Me.Location.X, Cursor.Position.Y + ptLast.Y - Me.Location.Y)
+    End Sub
+
+    Private Sub pbEsquinaDereita_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.Button = Windows.Forms.MouseButtons.Left AndAlso bAllowResize Then
+            ptLast = New Point(Me.Location.X + Me.Width - Cursor.Position.X, Me.Location.Y + Me.Height - Cursor.Position.Y)
+        End If
     End Sub
 
     Private Sub pbEsquinaDereita_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbEsquinaDereita.MouseUp
@@ -268,6 +283,15 @@ Public Class frmGeneric
         If ptLast = Nothing Or Not Utils.SimulateFormWithBorder() Then : Return
         End If
         Me.Size = New Size(Cursor.Position.X + ptLast.X - Me.Location.X, Cursor.Position.Y + ptLast.Y - Me.Location.Y)
+    End Sub
+
+    Private Sub pbPe_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.Button <> Windows.Forms.MouseButtons.Left Then : Return
+        End If
+        If bAllowResize AndAlso (e.X >= sender.Width - 2 Or e.Y >= sender.Height - 2) Then
+            ptLast = New Point(Me.Location.X + Me.Width - Cursor.Position.X, Me.Location.Y + Me.Height - Cursor.Position.Y)
+        Else : Me.MouseMoveForm(sender, e)
+        End If
     End Sub
 
     Private Sub pbPe_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbPe.MouseUp
