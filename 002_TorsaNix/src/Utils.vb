@@ -4,7 +4,6 @@ Imports System.Text.RegularExpressions
 Public Module Utils
    Public Const K_strSeparatorDestinatarios As String = ","
 
-   Private Const k_URL_SMS As String = "http://apisms.example/php/comun/ejecutarComando.php"
 
    Public Const GSM7Alphabet As String = "@£$¥èéùìòÇØøÅåΔ_ΦΓΛΩΠΨΣΘΞ^{}\[~]| €ÆæßÉ!""#¤%&'()*+,-./0123456789:;<=>?¡ABCDEFGHIJKLMNOPQRSTUVWXYZÄÖÑÜ§¿abcdefghijklmnopqrstuvwxyzäöñüà"
 
@@ -20,7 +19,7 @@ Public Module Utils
            Throw New Exception(My.Translates.Messages.Not_params_to_execute_command)
        End If
 
-       Dim Request As System.Net.WebRequest = System.Net.WebRequest.Create(k_URL_SMS)
+       Dim Request As System.Net.WebRequest = System.Net.WebRequest.Create(My.Settings.URL_SMS)
        Dim xmlResponse As System.Net.WebResponse = Nothing
        Try
            Request.Method = "POST"
@@ -34,10 +33,6 @@ Public Module Utils
        Catch ex As Exception
            Throw ex
        End Try
-
-       If Request IsNot Nothing Then
-           Request.GetRequestStream.Close()
-       End If
 
        If (xmlResponse Is Nothing) Then
            Throw New Exception(My.Translates.Messages.Not_load_XML)
@@ -76,7 +71,7 @@ Public Module Utils
 
        Dim xmlNavigator As Xml.XPath.XPathNavigator
        Try
-           Using respReader As Xml.XmlReader = Xml.XmlReader.Create(k_URL_SMS + "?command=" + strFunctionName + strParameters)
+           Using respReader As Xml.XmlReader = Xml.XmlReader.Create(My.Settings.URL_SMS + "?command=" + strFunctionName + strParameters)
                Dim xmlResp As New Xml.XPath.XPathDocument(respReader)
                xmlNavigator = xmlResp.CreateNavigator.SelectSingleNode("interface-response")
            End Using
