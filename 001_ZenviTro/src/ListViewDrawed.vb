@@ -172,8 +172,6 @@ Public Class ListViewDrawed
             g.DrawLine(New Pen(Globals.k_ColorFondoGris, 2.0F), width - c.Width, e.Bounds.Height, width, e.Bounds.Height)
         Next
 
-        g.Dispose()
-
 
     End Sub
 

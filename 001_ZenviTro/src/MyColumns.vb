@@ -9,6 +9,9 @@ Public Class MyColumns : Inherits ListView.ColumnHeaderCollection
     Public Sub New(ByVal owner As ListView)
         MyBase.New(owner)
         lColumnsWidth = New List(Of Integer)
+        ' Under Mono a new collection keeps a list of its own: it becomes the list view's collection.
+        Dim fiColumns As Reflection.FieldInfo = GetType(ListView).GetField("columns", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If fiColumns IsNot Nothing Then fiColumns.SetValue(owner, Me)
 
     End Sub
 
