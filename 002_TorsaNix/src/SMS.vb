@@ -55,6 +55,7 @@ Public Class SMS
         End Get
         Set(value As String)
             strDateTime = value
+            Date.TryParse(value, dDateTime)
         End Set
     End Property
 
@@ -121,9 +122,9 @@ Public Class SMS
                 ElseIf oxmlDocument.FirstChild.InnerText.StartsWith(k_strIdentifProgrammed) Then
                     ' Diversi varianti: "SMS programmato alle XX:XX del giorno XX/XX/XX"
                     dDateTimeProgrammed = CType(oxmlDocument.FirstChild.InnerText.Substring(k_strIdentifProgrammed.Length), Date)
-                    strStatus = My.Translates.Messages.SMS_programmed_at_time + TimeSend.ToString + My.Translates.Messages.Of_the_day + CStr(DateSend)
                     ' Il dateTIme impostato sull'oggetto SMS per l'IComparable include adesso il DateTimeProgrammed
                     dDateTime = dDateTimeProgrammed
+                    strStatus = My.Translates.Messages.SMS_programmed_at_time + TimeSend.ToString + My.Translates.Messages.Of_the_day + CStr(DateSend)
                 Else
                     strStatus = oxmlDocument.FirstChild.InnerText
                 End If
