@@ -1,0 +1,82 @@
+''' <summary>The start: login through frmLogin, the main window and its navigation.</summary>
+Public Class StartTests
+
+    <Fact>
+    Public Sub AutoConnectOpensMainWithSenderAndCredit()
+        Ui.Run(Sub()
+                   Dim frm As frmMain = Ui.OpenMain("start1", 57)
+                   Assert.True(frm.Visible)
+                   Assert.Equal("Tienda", frm.txRemiteToSend.Text)
+                   Assert.Equal("Tienda", frm.txDefaultFrom.Text)
+                   Assert.Equal("57", String.Concat(frm.pnCredito.Controls.Cast(Of Control).Select(Function(c) c.Tag)))
+                   frm.Dispose()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WrongPasswordKeepsTheLoginWindowAndNoLogin()
+        Ui.Run(Sub()
+                   Dim bLoginStayed As Boolean = False
+                   Using log = Ui.AnswerDialogs(Function(f)
+                                                    If TypeOf f IsNot frmLogin Then Return DialogResult.None
+                                                    bLoginStayed = True
+                                                    Return DialogResult.Cancel
+                                                End Function)
+                       Dim frm As frmMain = Ui.OpenMain("start2", strPassword:="mala")
+                       Assert.True(bLoginStayed)
+                       Assert.Contains(log, Function(s) s.StartsWith(TorsaNix.My.Translates.Messages.Validation_not_all_right))
+                       Assert.Null(Ui.Field(frm, "valid"))
+                       Assert.False(frm.Visible)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EmptyUserOrPasswordWarnsAndAsksNothing()
+        Ui.Run(Sub()
+                   Call New TorsaNix.sms_Login().Cancel()
+                   Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(Utils.k_Registry, False)
+                   Using log = Ui.AnswerDialogs()
+                       Dim frm As New frmLogin
+                       CType(frm, Form).Show()
+                       frm.cbUsers.Text = ""
+                       frm.buOK.PerformClick()
+                       frm.cbUsers.Text = "start3"
+                       frm.txPass.Text = ""
+                       frm.buOK.PerformClick()
+                       Assert.Equal(New String() {Global.ZenviTro.My.Resources.Messages.User_needed, Global.ZenviTro.My.Resources.Messages.Password_needed}, log.ToArray)
+                       Assert.Null(TorsaNix.Globals.g_strLogin)
+                       frm.Dispose()
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TopBarSelectsEachTab()
+        Ui.Run(Sub()
+                   Dim frm As frmMain = Ui.OpenMain("start4")
+                   For Each pair In {Tuple.Create(frm.pbContactos, frm.tpContactos), Tuple.Create(frm.pbMultimedia, frm.tpMultimedia),
+                                     Tuple.Create(frm.pbIntegracionWeb, frm.tpIntegracionWeb), Tuple.Create(frm.pbPreferencias, frm.tpPreferencias),
+                                     Tuple.Create(frm.pbEnviarSMS, frm.tpEnviarSMS)}
+                       Ui.Raise(pair.Item1, "Click")
+                       Assert.Same(pair.Item2, frm.tcMain.SelectedTab)
+                   Next
+                   frm.Dispose()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DisconnectCancelsTheLogin()
+        Ui.Run(Sub()
+                   Dim frm As frmMain = Ui.OpenMain("start5")
+                   Using log = Ui.AnswerDialogs(Function(f) If(TypeOf f Is frmLogin, DialogResult.Cancel, DialogResult.Yes))
+                       Ui.Raise(frm.pbConexion, "Click")
+                       Assert.Equal(Global.ZenviTro.My.Resources.Messages.Ask_disconnect, log.Single)
+                   End Using
+                   Assert.Null(TorsaNix.Globals.g_strLogin)
+                   Assert.Null(Ui.Field(frm, "valid"))
+                   frm.Dispose()
+               End Sub)
+    End Sub
+
+End Class
