@@ -375,8 +375,11 @@ Public Class SpecialListView
         ScrollMouse(sender, e)
     End Sub
 
+    ''' <summary>
+    ''' Scrolls the list by the wheel's delta: a notch down (-120) shows 120 px further down.
+    ''' </summary>
     Public Sub ScrollMouse(ByVal Sender As Object, ByVal e As MouseEventArgs)
-
+        Me.AutoScrollPosition = New Point(0, Math.Max(0, -Me.AutoScrollPosition.Y - e.Delta))
     End Sub
 
     Private Sub SpecialListView_PreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles Me.PreviewKeyDown

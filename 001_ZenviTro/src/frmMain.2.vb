@@ -31,7 +31,9 @@ Partial Public Class frmMain
                 frmD.Icon = Me.Icon
                 ' Cancelling throws into the outer Catch, which only writes to the console. The
                 ' user sees no message, and Finally still stops the progress display.
-                If frmD.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Throw New Exception(My.Resources.Messages.Operation_cancelled)
+                ' Windows open on this form's thread, not this one: under Mono, text measured on
+                ' two threads at once corrupts the drawing library.
+                If Me.Invoke(New Func(Of DialogResult)(AddressOf frmD.ShowDialog)) = Windows.Forms.DialogResult.Cancel Then Throw New Exception(My.Resources.Messages.Operation_cancelled)
 
                 Dim sType As Boolean = frmD.GetCheckedRadioButton
 
@@ -53,12 +55,14 @@ Partial Public Class frmMain
                 ' Pictures.Insert needs a file path, so the icons are written to the current
                 ' directory if absent. They are deleted after the export, but stay behind if an
                 ' exception escapes before that.
+                ' GDI+ saves them: under Mono it takes no "\" between folders, which the other
+                ' file calls take (MONO_IOMAP).
                 If Not IO.File.Exists(Environment.CurrentDirectory & "\Ok.png") Then _
-                    My.Resources.OK.Save(Environment.CurrentDirectory & "\Ok.png")
+                    My.Resources.OK.Save(IO.Path.Combine(Environment.CurrentDirectory, "Ok.png"))
                 If Not IO.File.Exists(Environment.CurrentDirectory & "\Cancel.png") Then _
-                    My.Resources.Cancel.Save(Environment.CurrentDirectory & "\Cancel.png")
+                    My.Resources.Cancel.Save(IO.Path.Combine(Environment.CurrentDirectory, "Cancel.png"))
                 If Not IO.File.Exists(Environment.CurrentDirectory & "\Programmed.png") Then _
-                    My.Resources.Programmed.Save(Environment.CurrentDirectory & "\Programmed.png")
+                    My.Resources.Programmed.Save(IO.Path.Combine(Environment.CurrentDirectory, "Programmed.png"))
 
                 AddAtFrmProgressValue(1, -1, -1)
 
@@ -285,10 +289,10 @@ Partial Public Class frmMain
                         xlWhenProgressBar.visible = True
 
                         If prProgress IsNot Nothing Then prProgress.Abort()
-                        Utils.ShowInformation(My.Resources.Messages.Export_data_OK)
+                        Me.Invoke(New Action(Of String)(AddressOf Utils.ShowInformation), My.Resources.Messages.Export_data_OK)
                     Catch ex As Exception
                         xlBook.Close(False)
-                        Utils.ShowCritical(My.Resources.Messages.Operation_not_executed_with_errors & vbCrLf & ex.Message)
+                        Me.Invoke(New Action(Of String)(AddressOf Utils.ShowCritical), My.Resources.Messages.Operation_not_executed_with_errors & vbCrLf & ex.Message)
                     End Try
                 End With
                 IO.File.Delete(Environment.CurrentDirectory & "\Ok.png")
@@ -314,9 +318,9 @@ Partial Public Class frmMain
                 ' The header has the same six fields, in the same order, as each message line
                 ' below.
                 sTextExcel = My.Resources.Forms.Column_Date & sText & _
-                              My.Resources.Forms.Column_Since & sText & _
-                              My.Resources.Forms.Column_Name & sText & _
-                              My.Resources.Forms.Column_Number & sText & _
+                              My.Resources.Forms.Column_Time & sText & _
+                              My.Resources.Forms.Column_From & sText & _
+                              My.Resources.Forms.Column_Recipients & sText & _
                               My.Resources.Forms.Column_Text & sText & _
                               My.Resources.Forms.Column_State & vbCrLf
                 'Create SMS's
@@ -336,9 +340,9 @@ Partial Public Class frmMain
                 ' WriteAllText without an encoding writes UTF-8 with no byte-order mark.
                 IO.File.WriteAllText(sFileName, sTextExcel)
                 If prProgress IsNot Nothing Then prProgress.Abort()
-                Utils.ShowInformation(My.Resources.Messages.Export_data_OK)
+                Me.Invoke(New Action(Of String)(AddressOf Utils.ShowInformation), My.Resources.Messages.Export_data_OK)
             Catch ex As Exception
-                Utils.ShowCritical(My.Resources.Messages.Operation_not_executed_with_errors & vbCrLf & ex.Message)
+                Me.Invoke(New Action(Of String)(AddressOf Utils.ShowCritical), My.Resources.Messages.Operation_not_executed_with_errors & vbCrLf & ex.Message)
             End Try
         Catch ex As Exception
             ' Errors outside the inner Try blocks are only written to the console.

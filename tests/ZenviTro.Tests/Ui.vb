@@ -42,6 +42,15 @@ Public Module Ui
         Return frm
     End Function
 
+    ''' <summary>
+    ''' Disposes the main window and its tooltip window, whose show timer, started when the pointer
+    ''' enters a control (as when a dialog closes over it), would otherwise still fire on it.
+    ''' </summary>
+    Public Sub CloseMain(ByVal frm As frmMain)
+        CType(Field(frm, "tooltip"), Form)?.Dispose()
+        frm.Dispose()
+    End Sub
+
     ''' <summary>Runs the action on the UI thread and brings back its exception.</summary>
     Public Sub Run(ByVal action As Action)
         SyncLock GetType(Ui)
@@ -108,6 +117,21 @@ Public Module Ui
             tmPoll.Dispose()
         End Sub
     End Class
+
+    ''' <summary>
+    ''' Answers a file dialog (under Mono a modal form of its own) as a user does: the file name and, if
+    ''' given, the type (from 1) go into its boxes and its Open/Save button is pressed. Give back what
+    ''' it returns (None) from the answer of AnswerDialogs; other windows are left as they are.
+    ''' </summary>
+    Public Function AnswerFileDialog(ByVal frm As Form, ByVal strFile As String, Optional ByVal iType As Integer = 0) As DialogResult
+        Dim fd As FileDialog = TryCast(frm.GetType.GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(frm), FileDialog)
+        If fd Is Nothing Then Return DialogResult.None
+        Dim fnBox = Function(strName As String) GetType(FileDialog).GetField(strName, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(fd)
+        If iType > 0 Then CType(fnBox("fileTypeComboBox"), ComboBox).SelectedIndex = iType - 1
+        CType(fnBox("fileNameComboBox"), ComboBox).Text = strFile
+        CType(fnBox("openSaveButton"), Button).PerformClick()
+        Return DialogResult.None
+    End Function
 
     ''' <summary>Raises a control's event as a user's action does (Click, DoubleClick, MouseDoubleClick ...).</summary>
     Public Sub Raise(ByVal ctrl As Object, ByVal strEvent As String, Optional ByVal e As EventArgs = Nothing)
