@@ -10,7 +10,8 @@ Partial Public Class frmMain
             Me.Close()
             Return
         End If
-        tooltip = New frmTransToolTip
+        tooltip = New frmTransToolTip With {.TextFont = Me.Font, .ForeBrush = Brushes.Black, .BackBrush = Brushes.LightYellow, .BorderColor = Globals.k_ColorFondoGris,
+                                            .ShadowColor = Color.DimGray, .WeightBorder = 1, .WeightShadow = 2, .MaxWidth = 300, .InitialDelay = 700, .DelayHide = 5000}
         tooltip.AddToolTipToControlsInForm(Me)
     End Sub
 

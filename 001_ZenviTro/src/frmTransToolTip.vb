@@ -247,7 +247,6 @@ Public Class frmTransToolTip
         g.FillRectangle(brBackBrush, iWeightBorder, iWeightBorder, szText.Width, szText.Height)
 
         g.DrawString(strTipShow, fTextFont, brForeBrush, rf)
-        g.Dispose()
         g = Nothing
 
         'Atualiza a posição da tooltip da tela
