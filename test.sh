@@ -8,4 +8,4 @@ export LD_LIBRARY_PATH="$PWD/tests/ZenviTro.Tests/bin/Debug/net48${LD_LIBRARY_PA
 # The tests keep their (Mono) registry in a home of their own, not the user's.
 TEST_HOME="$(mktemp -d)"
 trap 'rm -rf "$TEST_HOME"' EXIT
-xvfb-run -a --server-args="-screen 0 1280x1024x24" dotnet test ZenviTro.slnx "$@" -- RunConfiguration.EnvironmentVariables.HOME="$TEST_HOME"
+timeout 1800 xvfb-run -a --server-args="-screen 0 1280x1024x24" dotnet test ZenviTro.slnx "$@" -- RunConfiguration.EnvironmentVariables.HOME="$TEST_HOME"

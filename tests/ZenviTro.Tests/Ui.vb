@@ -11,6 +11,8 @@ Imports System.Windows.Forms
 ''' </summary>
 Public Module Ui
     Private frmHost As Form
+    Private exUnhandled As Exception
+    Private ReadOnly lMainWindows As New List(Of frmMain)
     Private gwStandIn As SmsGateway.Gateway
 
     ''' <summary>The gateway stand-in, started once on a free loopback port, with URL_SMS pointing at it.</summary>
@@ -38,9 +40,20 @@ Public Module Ui
         Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(Utils.k_Registry, False)
         Utils.UpdateLoginRegistry(strUser, strPassword, True, "Castellano", False, False)
         Dim frm As New frmMain
+        lMainWindows.Add(frm)
         frm.Show()
         Return frm
     End Function
+
+    ''' <summary>Disposes the main windows a test opened, with their tooltips, whose timers outlive them.</summary>
+    Private Sub CloseMainWindows()
+        For Each frm As frmMain In lMainWindows
+            Dim frmToolTip As Form = CType(Field(frm, "tooltip"), Form)
+            If frmToolTip IsNot Nothing Then frmToolTip.Dispose()
+            frm.Dispose()
+        Next
+        lMainWindows.Clear()
+    End Sub
 
     ''' <summary>Runs the action on the UI thread and brings back its exception.</summary>
     Public Sub Run(ByVal action As Action)
@@ -55,6 +68,8 @@ Public Module Ui
                                                      frmHost = New Form
                                                      frmHost.CreateControl()
                                                      Dim h As IntPtr = frmHost.Handle
+                                                     ' An exception in an event fails the test instead of opening Mono's error window.
+                                                     AddHandler Application.ThreadException, Sub(o, e) exUnhandled = e.Exception
                                                      evReady.Set()
                                                      Application.Run()
                                                  End Sub) With {.IsBackground = True}
@@ -64,13 +79,19 @@ Public Module Ui
             End If
         End SyncLock
         Dim exRaised As Exception = Nothing
-        frmHost.Invoke(New MethodInvoker(Sub()
-                                             Try
-                                                 action()
-                                             Catch ex As Exception
-                                                 exRaised = ex
-                                             End Try
-                                         End Sub))
+        Dim arRun As IAsyncResult = frmHost.BeginInvoke(New MethodInvoker(Sub()
+                                                                              Try
+                                                                                  action()
+                                                                              Catch ex As Exception
+                                                                                  exRaised = ex
+                                                                              Finally
+                                                                                  CloseMainWindows()
+                                                                              End Try
+                                                                              If exRaised Is Nothing Then exRaised = exUnhandled
+                                                                              exUnhandled = Nothing
+                                                                          End Sub))
+        ' A window nobody answers would hold every later test: the test fails instead.
+        If Not arRun.AsyncWaitHandle.WaitOne(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("The UI thread did not finish in 2 minutes.")
         If exRaised IsNot Nothing Then ExceptionDispatchInfo.Capture(exRaised).Throw()
     End Sub
 
