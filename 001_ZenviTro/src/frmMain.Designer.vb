@@ -2277,6 +2277,7 @@ Partial Class frmMain
         Me.HelpProvider1.SetHelpNavigator(Me.pnPreferencesWhenShowNext, CType(resources.GetObject("pnPreferencesWhenShowNext.HelpNavigator"), System.Windows.Forms.HelpNavigator))
         resources.ApplyResources(Me.pnPreferencesWhenShowNext, "pnPreferencesWhenShowNext")
         Me.pnPreferencesWhenShowNext.Name = "pnPreferencesWhenShowNext"
+        Me.pnPreferencesWhenShowNext.Enabled = False
         Me.HelpProvider1.SetShowHelp(Me.pnPreferencesWhenShowNext, CType(resources.GetObject("pnPreferencesWhenShowNext.ShowHelp"), Boolean))
         '
         'cbWhenShowNextOther
@@ -2287,6 +2288,7 @@ Partial Class frmMain
         Me.HelpProvider1.SetHelpNavigator(Me.cbWhenShowNextOther, CType(resources.GetObject("cbWhenShowNextOther.HelpNavigator"), System.Windows.Forms.HelpNavigator))
         Me.cbWhenShowNextOther.Items.AddRange(New Object() {resources.GetString("cbWhenShowNextOther.Items"), resources.GetString("cbWhenShowNextOther.Items1")})
         Me.cbWhenShowNextOther.Name = "cbWhenShowNextOther"
+        Me.cbWhenShowNextOther.Enabled = False
         Me.HelpProvider1.SetShowHelp(Me.cbWhenShowNextOther, CType(resources.GetObject("cbWhenShowNextOther.ShowHelp"), Boolean))
         '
         'rbWhenShowNextOther
@@ -2320,6 +2322,7 @@ Partial Class frmMain
         Me.pnWhenShowNextEnumerate.Controls.Add(Me.cbWhenShowNextEnumerateSeparator)
         resources.ApplyResources(Me.pnWhenShowNextEnumerate, "pnWhenShowNextEnumerate")
         Me.pnWhenShowNextEnumerate.Name = "pnWhenShowNextEnumerate"
+        Me.pnWhenShowNextEnumerate.Enabled = False
         Me.HelpProvider1.SetShowHelp(Me.pnWhenShowNextEnumerate, CType(resources.GetObject("pnWhenShowNextEnumerate.ShowHelp"), Boolean))
         '
         'rbWhenShowNextEnumerateBegin

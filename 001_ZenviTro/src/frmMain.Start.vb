@@ -44,6 +44,8 @@ Partial Public Class frmMain
 
         Utils.ReadOptionsRegistry(valid.Cuenta, iSMSInHistorics, bAlterDimensionsImage, strNewDimensionsImage, strFormatImage, iQualityImageJPG, bSplitWords, strCharsShowNext, bCharsShowNextAtBegin, bWorkInLocal, bSaveUnknownContact, oShowStatusSMS)
 
+        bReadingOptions = True
+        cbIdioma.SelectedIndex = IIf(My.Application.UICulture.TwoLetterISOLanguageName = "gl", 0, 1)
         nupSMSHistorics.Value = Math.Max(nupSMSHistorics.Minimum, Math.Min(nupSMSHistorics.Maximum, iSMSInHistorics))
         rbImageReDimensions.Checked = bAlterDimensionsImage
         rbImageOriginal.Checked = Not bAlterDimensionsImage
@@ -69,6 +71,7 @@ Partial Public Class frmMain
             rbWhenShowNextOther.Checked = True
             cbWhenShowNextOther.Text = strCharsShowNext
         End If
+        bReadingOptions = False
 
         ShowStatusPanel(TypeOf oShowStatusSMS Is String AndAlso CBool(oShowStatusSMS))
     End Sub
