@@ -110,6 +110,20 @@ Public Class frmImage
 
     End Sub
 
+    Private Sub pbImage_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.Button <> Windows.Forms.MouseButtons.Left Then Return
+        'The selection, inside the image shown, is drawn on a copy of imForPaint
+        rectSelected = Rectangle.FromLTRB(Math.Min(ptOrigin.X, e.X), Math.Min(ptOrigin.Y, e.Y), Math.Max(ptOrigin.X, e.X), Math.Max(ptOrigin.Y, e.Y))
+        rectSelected.Intersect(New Rectangle(Point.Empty, imForPaint.Size))
+        Dim imSelection As Bitmap = imForPaint.Clone
+        Using g As Graphics = Graphics.FromImage(imSelection)
+            g.DrawRectangle(New Pen(Color.Red) With {.DashStyle = Drawing2D.DashStyle.Dash}, rectSelected)
+        End Using
+        If pbImage.Image IsNot imForPaint Then pbImage.Image.Dispose()
+        pbImage.Image = imSelection
+        buCutOut.Visible = (rectSelected.Width > 0 AndAlso rectSelected.Height > 0)
+    End Sub
+
     Private Sub buRestore_Click(sender As System.Object, e As System.EventArgs) Handles buRestore.Click
         Dim sz As Size
         'Restaura la imagen original, lo cual significa regresar a la imagen origen PERO MANTENIENDO EL TAMAÑO
@@ -326,7 +340,7 @@ Public Class frmImage
             ' The directory part is taken without a trailing separator. It is compared exactly
             ' with the first entry from frmMain.GetCurrentPath, and the main list is refreshed
             ' only when they match.
-            If sfdImage.FileName.Substring(0, sfdImage.FileName.LastIndexOf("\")) = CStr(frmMain.GetCurrentPath(0)) Then
+            If IO.Path.GetDirectoryName(sfdImage.FileName) = CStr(frmMain.GetCurrentPath(0)) Then
                 frmMain.ShowImageFiles()
             End If
         Catch ex As Exception

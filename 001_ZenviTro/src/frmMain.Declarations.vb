@@ -9,7 +9,7 @@ Partial Public Class frmMain
     Private Delegate Sub AddSmsToLV(ByVal sms As SmsInfo)
     Private Delegate Sub ChangeDataSms(ByVal sms As SmsInfo, ByVal strStatus As String)
     Private Delegate Sub ChangesAtTvFolders(ByVal tnParent As TreeNode, ByVal tnChild As TreeNode)
-    Private Delegate Sub ChangesAtlvFiles(ByVal lvFiles As ListViewDrawed, ByVal lviFile As ListViewItem)
+    Private Delegate Sub ChangesAtlvFiles(ByVal lvFiles As ListViewDrawed, ByVal lviFile As ListViewItem, ByVal imThumb As Image)
 
 #End Region
 

@@ -49,6 +49,7 @@ Partial Public Class frmMain
         rbImageReDimensions.Checked = bAlterDimensionsImage
         rbImageOriginal.Checked = Not bAlterDimensionsImage
         cbImageDimensions.Text = strNewDimensionsImage
+        PutImageDimensions(strNewDimensionsImage)
         cbImageFormat.Text = strFormatImage
         tbImageQuality.Value = Math.Max(tbImageQuality.Minimum, Math.Min(tbImageQuality.Maximum, iQualityImageJPG))
         chkDividePalabras.Checked = bSplitWords
