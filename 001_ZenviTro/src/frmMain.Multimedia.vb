@@ -341,14 +341,7 @@ Partial Public Class frmMain
         If strFile Is Nothing Then
             Utils.ShowExclamation(My.Resources.Messages.Select_file_to_send)
             Return
-        ElseIf txRemiteMultimedia.Text.Trim = "" Then
-            Utils.ShowExclamation(My.Resources.Messages.EnvioSMS_Falta_remite)
-            Return
-        ElseIf GetRecipientEntries(rtxDestinatariosMultimedia.Text).Count = 0 Then
-            Utils.ShowExclamation(My.Resources.Messages.EnvioSMS_Falta_destinatario)
-            Return
-        ElseIf txTextMultimedia.Text.Trim = "" Then
-            Utils.ShowExclamation(My.Resources.Messages.EnvioSMS_Falta_texto)
+        ElseIf WarnEmptySendField(txRemiteMultimedia, rtxDestinatariosMultimedia, txTextMultimedia) Then
             Return
         End If
 

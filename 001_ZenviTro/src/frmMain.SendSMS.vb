@@ -281,17 +281,24 @@ Partial Public Class frmMain
 
 #Region "Envio"
 
-    Private Sub buSend_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles buSend.Click
-        If txRemiteToSend.Text.Trim = "" Then
+    ''' <summary>
+    ''' Warns of the first empty field of a send (sender, recipients, text); True when one is empty.
+    ''' </summary>
+    Private Function WarnEmptySendField(ByVal txRemite As TextBox, ByVal rtxDestinatarios As RichTextBox, ByVal txText As TextBox) As Boolean
+        If txRemite.Text.Trim = "" Then
             Utils.ShowExclamation(My.Resources.Messages.EnvioSMS_Falta_remite)
-            Return
-        ElseIf GetRecipientEntries(rtxDestinatariosToSend.Text).Count = 0 Then
+        ElseIf GetRecipientEntries(rtxDestinatarios.Text).Count = 0 Then
             Utils.ShowExclamation(My.Resources.Messages.EnvioSMS_Falta_destinatario)
-            Return
-        ElseIf txTextToSend.Text.Trim = "" Then
+        ElseIf txText.Text.Trim = "" Then
             Utils.ShowExclamation(My.Resources.Messages.EnvioSMS_Falta_texto)
-            Return
+        Else
+            Return False
         End If
+        Return True
+    End Function
+
+    Private Sub buSend_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles buSend.Click
+        If WarnEmptySendField(txRemiteToSend, rtxDestinatariosToSend, txTextToSend) Then Return
 
         ' A scheduled send goes with the minutes until the chosen date and time.
         Dim iMinutes As Integer = 0
