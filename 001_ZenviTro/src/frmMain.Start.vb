@@ -10,7 +10,8 @@ Partial Public Class frmMain
             Me.Close()
             Return
         End If
-        tooltip = New frmTransToolTip
+        tooltip = New frmTransToolTip With {.TextFont = Me.Font, .ForeBrush = Brushes.Black, .BackBrush = Brushes.LightYellow, .BorderColor = Globals.k_ColorFondoGris,
+                                            .ShadowColor = Color.DimGray, .WeightBorder = 1, .WeightShadow = 2, .MaxWidth = 300, .InitialDelay = 700, .DelayHide = 5000}
         tooltip.AddToolTipToControlsInForm(Me)
     End Sub
 
@@ -44,10 +45,13 @@ Partial Public Class frmMain
 
         Utils.ReadOptionsRegistry(valid.Cuenta, iSMSInHistorics, bAlterDimensionsImage, strNewDimensionsImage, strFormatImage, iQualityImageJPG, bSplitWords, strCharsShowNext, bCharsShowNextAtBegin, bWorkInLocal, bSaveUnknownContact, oShowStatusSMS)
 
+        bReadingOptions = True
+        cbIdioma.SelectedIndex = IIf(My.Application.UICulture.TwoLetterISOLanguageName = "gl", 0, 1)
         nupSMSHistorics.Value = Math.Max(nupSMSHistorics.Minimum, Math.Min(nupSMSHistorics.Maximum, iSMSInHistorics))
         rbImageReDimensions.Checked = bAlterDimensionsImage
         rbImageOriginal.Checked = Not bAlterDimensionsImage
         cbImageDimensions.Text = strNewDimensionsImage
+        PutImageDimensions(strNewDimensionsImage)
         cbImageFormat.Text = strFormatImage
         tbImageQuality.Value = Math.Max(tbImageQuality.Minimum, Math.Min(tbImageQuality.Maximum, iQualityImageJPG))
         chkDividePalabras.Checked = bSplitWords
@@ -69,6 +73,7 @@ Partial Public Class frmMain
             rbWhenShowNextOther.Checked = True
             cbWhenShowNextOther.Text = strCharsShowNext
         End If
+        bReadingOptions = False
 
         ShowStatusPanel(TypeOf oShowStatusSMS Is String AndAlso CBool(oShowStatusSMS))
     End Sub

@@ -52,7 +52,6 @@ Public Class HistoricTests
                        Ui.Raise(frm.slvHistoric.Controls(1).Controls(1), "MouseWheel", New MouseEventArgs(MouseButtons.None, 0, 0, 0, pair.Item1))
                        Assert.Equal(pair.Item2, frm.slvHistoric.AutoScrollPosition.Y)
                    Next
-                   Ui.CloseMain(frm)
                End Sub)
     End Sub
 
@@ -70,7 +69,6 @@ Public Class HistoricTests
                    Ui.Raise(frm.buLoadHistoric, "Click")
                    Assert.Equal("SMS 1 a 3 de 3", frm.lblHistoric.Text)
                    Assert.Equal(New Object() {"False", 4}, {Utils.ReadOptionRegistry("hist2", "WorkInLocal"), Utils.ReadOptionRegistry("hist2", "SMSInHistorics")})
-                   Ui.CloseMain(frm)
                End Sub)
     End Sub
 
@@ -83,7 +81,6 @@ Public Class HistoricTests
                    Ui.Raise(frm.buLoadHistoricMassive, "Click")
                    Assert.Equal("SMS 1 a 1 de 1", frm.lblHistoricMassive.Text)
                    Assert.Equal({"600111223, 600111224"}, Listed(frm.slvHistoricMassive, 4))
-                   Ui.CloseMain(frm)
                End Sub)
     End Sub
 
@@ -117,7 +114,6 @@ Public Class HistoricTests
                    Environment.CurrentDirectory = strCurrent
                    Assert.Equal(strTxt.Select(Function(s) String.Join(vbTab, s.Split(vbTab).Skip(1))),
                                 IO.File.ReadAllLines(IO.Path.Combine(strDir, "Book1.txt")).Select(Function(s) String.Join(vbTab, s.Split(vbTab).Skip(2))))
-                   Ui.CloseMain(frm)
                End Sub)
     End Sub
 
