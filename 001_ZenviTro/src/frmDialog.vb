@@ -5,7 +5,7 @@
 Public Class frmDialog
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>What the dialog shows, in order: a label's text, or a radio button's image, value, check and focus.</summary>
+    ''' <summary>What the dialog shows, in order: a label's text, or a radio button's text or image, value, check and focus.</summary>
     Private lItems As New List(Of Object())
     Private lRadioButtons As New List(Of RadioButton)
     Private strAccept, strCancel As String
@@ -29,11 +29,11 @@ Public Class frmDialog
     End Sub
 
     ''' <summary>
-    ''' Adds a choice showing the image; oValue is what GetCheckedRadioButton gives when it is the
-    ''' checked one, and bFocus gives it the focus.
+    ''' Adds a choice showing the text or image oContent; oValue is what GetCheckedRadioButton gives
+    ''' when it is the checked one, and bFocus gives it the focus.
     ''' </summary>
-    Public Sub AddRadioButton(ByVal imImage As Image, ByVal oValue As Object, ByVal bChecked As Boolean, ByVal bFocus As Boolean)
-        lItems.Add(New Object() {imImage, oValue, bChecked, bFocus})
+    Public Sub AddRadioButton(ByVal oContent As Object, ByVal oValue As Object, ByVal bChecked As Boolean, ByVal bFocus As Boolean)
+        lItems.Add(New Object() {oContent, oValue, bChecked, bFocus})
     End Sub
 
     Public Function GetCheckedRadioButton() As Object
@@ -54,8 +54,14 @@ Public Class frmDialog
                 flpContent.Controls.Add(New Label With {.Text = oItem(0), .AutoSize = True})
                 Continue For
             End If
-            Dim rb As New RadioButton With {.Image = oItem(0), .ImageAlign = ContentAlignment.MiddleRight, .Tag = oItem(1), .Checked = oItem(2),
-                                            .Size = New Size(oItem(0).Width + 24, oItem(0).Height + 8)}
+            Dim rb As New RadioButton With {.Tag = oItem(1), .Checked = oItem(2), .AutoSize = TypeOf oItem(0) Is String}
+            If rb.AutoSize Then
+                rb.Text = oItem(0)
+            Else
+                rb.Image = oItem(0)
+                rb.ImageAlign = ContentAlignment.MiddleRight
+                rb.Size = New Size(oItem(0).Width + 24, oItem(0).Height + 8)
+            End If
             lRadioButtons.Add(rb)
             flpContent.Controls.Add(rb)
             If oItem(3) Then AddHandler Me.Shown, Sub() rb.Select()

@@ -41,15 +41,13 @@ Partial Public Class frmMain
 #Region "Destinatarios"
 
     ''' <summary>
-    ''' The address book of the account (or the page of iShow contacts from iStart, iTotal getting the
-    ''' count of the book); Nothing (after telling why) when the gateway can't give it.
+    ''' The address book of the account; Nothing (after telling why) when the gateway can't give it.
     ''' </summary>
-    Private Function GetBook(Optional ByVal iStart As Integer = 0, Optional ByVal iShow As Integer = 0, Optional ByRef iTotal As Integer = 0) As ColOfAddress
+    Private Function GetBook() As ColOfAddress
         Dim oBook As New sms_getAddressBook
         Utils.SetCursorWait()
         Try
-            oBook.Execute(iStart, iShow)
-            iTotal = oBook.nAddresses
+            oBook.Execute()
             Return oBook.Addresses
         Catch ex As Exception
             Utils.ShowCritical(ex.Message)
@@ -60,15 +58,13 @@ Partial Public Class frmMain
     End Function
 
     ''' <summary>
-    ''' Fills lv with the address book (or a page of it, as GetBook gives it): name and number, each
-    ''' item's Tag its Address. Gives the contacts, Nothing when the gateway can't give them.
+    ''' Fills lv with the address book: name and number, each item's Tag its Address.
     ''' </summary>
-    Private Function LoadBookInLv(ByVal lv As ListViewDrawed, Optional ByVal iStart As Integer = 0, Optional ByVal iShow As Integer = 0, Optional ByRef iTotal As Integer = 0) As ColOfAddress
-        Dim caBook As ColOfAddress = GetBook(iStart, iShow, iTotal)
-        If caBook Is Nothing Then Return Nothing
+    Private Sub LoadBookInLv(ByVal lv As ListViewDrawed)
+        Dim caBook As ColOfAddress = GetBook()
+        If caBook Is Nothing Then Return
         FillLv(lv, New String() {"Column_Name", "Column_Number"}, caBook.Select(Function(adr) New ListViewItem(New String() {adr.Name, adr.Number}) With {.Tag = adr}))
-        Return caBook
-    End Function
+    End Sub
 
     ''' <summary>
     ''' Fills lv with the distribution lists: name and members, each item's Tag its ListDistr.

@@ -3,7 +3,8 @@
 ' its workbooks, with the members the program calls on the application, workbooks, sheets, ranges, fonts,
 ' borders, pictures and page setup. Making the application visible writes the active sheet of each open
 ' workbook to <workbook>.txt in the current directory (one line a row, cells tab-separated), so that what
-' was exported can be read; Workbooks.Open reads such a text file of rows (tab- or ";"-separated).
+' was exported can be read; Workbooks.Open opens a text file of rows (cells tab- or ";"-separated), whatever
+' its extension, as a workbook of one sheet.
 
 Namespace Excel
 
@@ -94,6 +95,21 @@ Namespace Excel
             iBooks += 1
             lBooks.Add(New Workbook(app, "Book" & iBooks))
             lBooks.Last.Sheets.Add("Sheet1")
+            Return lBooks.Last
+        End Function
+
+        ''' <summary>Opens a text file of rows, cells tab- or ";"-separated, as a workbook of one sheet.</summary>
+        Public Function Open(ByVal strFile As String) As Workbook
+            Dim strLines() As String = IO.File.ReadAllLines(strFile)
+            Dim strSeparator As String = If(strLines.Any(Function(s) s.Contains(vbTab)), vbTab, ";")
+            lBooks.Add(New Workbook(app, IO.Path.GetFileName(strFile)))
+            Dim ws As Worksheet = lBooks.Last.Sheets.Add(IO.Path.GetFileNameWithoutExtension(strFile))
+            For r As Integer = 1 To strLines.Length
+                Dim strCells() As String = strLines(r - 1).Split(strSeparator)
+                For c As Integer = 1 To strCells.Length
+                    ws.dicCells(Tuple.Create(r, c)) = strCells(c - 1)
+                Next
+            Next
             Return lBooks.Last
         End Function
 

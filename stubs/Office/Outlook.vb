@@ -1,70 +1,43 @@
 ' Outlook stand-in: the program reaches Outlook late-bound through CreateObject("Outlook.Application"), which
-' under Mono makes the class whose ProgId fits from an assembly beside the program. Its MAPI namespace holds
-' one store whose folders of contacts are text files of rows (name and mobile number, tab- or ";"-separated),
-' one folder a file, named by the file's name without extension. The setting ContactsFiles names the files
-' (several apart by the path separator); it starts from the environment variable OUTLOOK_CONTACTS.
+' under Mono makes the class whose ProgId fits from an assembly beside the program. Its MAPI namespace hands
+' the default folder of contacts, read from a text file of rows (full name and mobile number, tab- or
+' ";"-separated) that the setting OUTLOOK_CONTACTS (an environment variable) names, Contacts.txt in the
+' current directory without it; the folder takes the file's name.
 
 Namespace Outlook
 
     <ProgId("Outlook.Application")>
     Public Class Application
-        ''' <summary>The text files of rows that are the folders of contacts.</summary>
-        Public Shared Property ContactsFiles As String = Environment.GetEnvironmentVariable("OUTLOOK_CONTACTS")
-
         Public Function GetNamespace(ByVal strType As String) As [NameSpace]
+            If strType <> "MAPI" Then Throw New COMException("Unknown namespace " & strType)
             Return New [NameSpace]
         End Function
     End Class
 
     Public Class [NameSpace]
-        ''' <summary>The stores: one, named by the user, holding a folder for each file of ContactsFiles.</summary>
-        Public ReadOnly Property Folders As New Folders
-
-        Friend Sub New()
-            Dim fdStore As New MAPIFolder With {.Name = Environment.UserName}
-            For Each strFile As String In If(Application.ContactsFiles, "").Split(New Char() {IO.Path.PathSeparator}, StringSplitOptions.RemoveEmptyEntries)
-                fdStore.Folders.lFolders.Add(MAPIFolder.FromFile(strFile))
-            Next
-            Folders.lFolders.Add(fdStore)
-        End Sub
-    End Class
-
-    Public Class Folders
-        Implements IEnumerable
-        Friend ReadOnly lFolders As New List(Of MAPIFolder)
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return lFolders.Count
-            End Get
-        End Property
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return lFolders.GetEnumerator()
+        ''' <summary>Type 10 (olFolderContacts): the folder of contacts of the file OUTLOOK_CONTACTS names.</summary>
+        Public Function GetDefaultFolder(ByVal iFolderType As Integer) As MAPIFolder
+            If iFolderType <> 10 Then Throw New COMException("No folder of type " & iFolderType)
+            Return New MAPIFolder(If(Environment.GetEnvironmentVariable("OUTLOOK_CONTACTS"), "Contacts.txt"))
         End Function
     End Class
 
     Public Class MAPIFolder
-        Public Property Name As String
-        ''' <summary>2 (olContactItem) for a folder of contacts, 0 (olMailItem) for a store.</summary>
-        Public Property DefaultItemType As Integer
-        Public ReadOnly Property Folders As New Folders
+        Public ReadOnly Property Name As String
         Public ReadOnly Property Items As New List(Of ContactItem)
+        Public ReadOnly Property Folders As New List(Of MAPIFolder)
 
-        ''' <summary>A folder of contacts from a text file of rows: name and mobile number.</summary>
-        Friend Shared Function FromFile(ByVal strFile As String) As MAPIFolder
-            Dim fd As New MAPIFolder With {.Name = IO.Path.GetFileNameWithoutExtension(strFile), .DefaultItemType = 2}
+        Friend Sub New(ByVal strFile As String)
+            Name = IO.Path.GetFileNameWithoutExtension(strFile)
+            If Not IO.File.Exists(strFile) Then Return
             For Each strLine As String In IO.File.ReadAllLines(strFile).Where(Function(s) s.Trim <> "")
                 Dim strCells() As String = strLine.Split(If(strLine.Contains(vbTab), vbTab, ";"))
-                fd.Items.Add(New ContactItem With {.FullName = strCells(0), .MobileTelephoneNumber = If(strCells.Length > 1, strCells(1), "")})
+                Items.Add(New ContactItem With {.FullName = strCells(0), .MobileTelephoneNumber = If(strCells.Length > 1, strCells(1), "")})
             Next
-            Return fd
-        End Function
+        End Sub
     End Class
 
     Public Class ContactItem
-        ''' <summary>40: olContact.</summary>
-        Public ReadOnly Property [Class] As Integer = 40
         Public Property FullName As String
         Public Property MobileTelephoneNumber As String
     End Class

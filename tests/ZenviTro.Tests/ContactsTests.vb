@@ -1,168 +1,138 @@
-Imports System.IO
 Imports SmsGateway
-Imports M = ZenviTro.My.Resources.Messages
 
-''' <summary>The contacts panel against the gateway stand-in: the book, its import and export.</summary>
+''' <summary>The address book panel against the gateway stand-in: the book, its imports and its export.</summary>
 Public Class ContactsTests
-    Implements IDisposable
 
-    Private ReadOnly strDir As String = Path.Combine(Path.GetTempPath, "zt" & Guid.NewGuid.ToString("N").Substring(0, 8))
-
-    Public Sub New()
-        Directory.CreateDirectory(strDir)
-        ' Mono's file dialogs open on the desktop, which the tests' home lacks.
-        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Directory.Delete(strDir, True)
-    End Sub
-
-    ''' <summary>Opens frmMain on the contacts panel for a new account whose book holds C01 (600000001) to Cn.</summary>
-    Private Shared Function OpenBook(ByVal strUser As String, ByVal n As Integer) As frmMain
+    ''' <summary>Opens frmMain on the contacts panel for a new account whose book holds the names (numbers 60000000n).</summary>
+    Private Function OpenBook(ByVal strUser As String, ByVal ParamArray strNames() As String) As frmMain
         Dim frm As frmMain = Ui.OpenMain(strUser)
-        Dim acc As Account = Ui.Gateway.Accounts(strUser)
-        acc.lBook.AddRange(Contacts(n))
-        acc.iLastId = n
-        frm.tcMain.SelectedTab = frm.tpContactos
-        frm.rbContactos_NC.Checked = True
+        Ui.Gateway.Accounts(strUser).lBook.AddRange(strNames.Select(Function(s, i) New Contact With {.iId = i + 1, .strName = s, .strNumber = "60000000" & (i + 1)}))
+        Ui.Gateway.Accounts(strUser).iLastId = strNames.Length
+        Ui.Raise(frm.pbContactos, "Click")
         Return frm
     End Function
 
-    Private Shared Function Contacts(ByVal n As Integer) As IEnumerable(Of Contact)
-        Return Enumerable.Range(1, n).Select(Function(i) New Contact With {.iId = i, .strName = "C" & i.ToString("00"), .strNumber = (600000000 + i).ToString})
+    ''' <summary>The stand-in's book of the account, "name:number" each.</summary>
+    Private Function Book(ByVal strUser As String) As String()
+        Return Ui.Gateway.Accounts(strUser).lBook.Select(Function(c) c.strName & ":" & c.strNumber).ToArray
     End Function
 
-    Private Shared Function Book(ByVal strUser As String) As String()
-        Return Ui.Gateway.Accounts(strUser).lBook.Select(Function(c) c.strName & "=" & c.strNumber).ToArray
-    End Function
-
-    ''' <summary>Answers a file dialog as a user does: the name typed into its box and its button pressed.</summary>
-    Friend Shared Function TypeFileName(ByVal f As Form, ByVal strFile As String) As DialogResult
-        Dim cbName As ComboBox = FormsTests.AllControls(f).OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-        If cbName IsNot Nothing Then cbName.Text = strFile : CType(f.AcceptButton, Button).PerformClick()
-        Return DialogResult.None
+    ''' <summary>A file in the tests' home (test.sh makes one a run), where the file dialogs are left.</summary>
+    Private Function HomeFile(ByVal strName As String, Optional ByVal strText As String = Nothing) As String
+        Dim strFile As String = IO.Path.Combine(IO.Directory.CreateDirectory(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "contacts")).FullName, strName)
+        If strText IsNot Nothing Then IO.File.WriteAllText(strFile, strText)
+        Return strFile
     End Function
 
     <Fact>
-    Public Sub PagesThroughTheBookAndAnEmptyOneIsAnEmptyList()
+    Public Sub LoadAddSaveAndDeleteAContact()
         Ui.Run(Sub()
-                   Dim frm As frmMain = OpenBook("book1", 0)
-                   Using log = Ui.AnswerDialogs()
-                       Ui.Raise(frm.buLoadBook, "Click")
-                       Assert.Empty(log)
-                   End Using
-                   Assert.Equal(0, frm.lvBook.Items.Count)
-                   Assert.Equal("Contactos 0 a 0 de 0", frm.lblBook.Text)
-
-                   Ui.Gateway.Accounts("book1").lBook.AddRange(Contacts(60))
-                   Ui.Raise(frm.buLoadBook, "Click")
-                   Dim n As Integer = frm.lvBook.Items.Count
-                   Assert.InRange(n, 2, 59)
-                   Assert.Equal("Contactos 1 a " & n & " de 60", frm.lblBook.Text)
-                   Ui.Raise(frm.buNextBook, "Click")
-                   Assert.Equal("C" & (n + 1).ToString("00"), frm.lvBook.Items(0).Text)
-                   Ui.Raise(frm.buPreviousBook, "Click")
-                   Assert.Equal("C01", frm.lvBook.Items(0).Text)
-                   Ui.Raise(frm.buLastBook, "Click")
-                   Assert.Equal("C60", frm.lvBook.Items(frm.lvBook.Items.Count - 1).Text)
-                   Assert.Equal("Contactos " & (60 - frm.lvBook.Items.Count + 1) & " a 60 de 60", frm.lblBook.Text)
-                   Ui.Raise(frm.buFirstBook, "Click")
-                   Assert.Equal("C01", frm.lvBook.Items(0).Text)
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub AddsChangesAndDeletesAContact()
-        Ui.Run(Sub()
-                   Dim frm As frmMain = OpenBook("book2", 2)
-                   Ui.Raise(frm.buLoadBook, "Click")
-                   frm.txName.Text = "Ana"
-                   frm.txNumber.Text = "699000000"
-                   Ui.Raise(frm.buAddBook, "Click")
-                   Assert.Equal({"C01=600000001", "C02=600000002", "Ana=699000000"}, Book("book2"))
-                   Assert.Equal("Ana", frm.lvBook.Items(0).Text)
-
-                   frm.lvBook.Items(0).Selected = True
-                   Assert.Equal("699000000", frm.txNumber.Text)
-                   frm.txName.Text = "Ana Pérez"
-                   Ui.Raise(frm.buSaveBook, "Click")
-                   Assert.Equal("Ana Pérez=699000000", Book("book2").Last)
-                   Assert.Equal("Ana Pérez", frm.lvBook.SelectedItems(0).Text)
-
+                   Dim frm As frmMain = OpenBook("cont1")
                    Using log = Ui.AnswerDialogs(Function(f) DialogResult.Yes)
-                       Ui.Raise(frm.buDelBook, "Click")
-                       Assert.Equal(M.Confirm_delete_contact, log.Single)
-                   End Using
-                   Assert.Equal({"C01=600000001", "C02=600000002"}, Book("book2"))
-                   Assert.Equal("Contactos 1 a 2 de 2", frm.lblBook.Text)
-                   Assert.Equal("", frm.txName.Text)
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub AContactLackingNameOrNumberWarnsAndAddsNothing()
-        Ui.Run(Sub()
-                   Dim frm As frmMain = OpenBook("book3", 0)
-                   Using log = Ui.AnswerDialogs()
-                       frm.txNumber.Text = "699000000"
+                       Ui.Raise(frm.buLoadBook, "Click")
+                       Assert.Equal("Contactos 0 a 0 de 0", frm.lblBook.Text)
                        Ui.Raise(frm.buAddBook, "Click")
                        frm.txName.Text = "Ana"
-                       frm.txNumber.Text = " "
                        Ui.Raise(frm.buAddBook, "Click")
-                       Assert.Equal({M.Lack_name_address, M.Lack_number_address}, log.ToArray)
+                       frm.txNumber.Text = "600111222"
+                       Ui.Raise(frm.buAddBook, "Click")
+                       Assert.Equal({"Ana:600111222"}, Book("cont1"))
+                       Assert.Equal("Contactos 1 a 1 de 1", frm.lblBook.Text)
+
+                       frm.txName.Text = ""
+                       frm.lvBook.Items(0).Selected = True
+                       Assert.Equal("Ana", frm.txName.Text)
+                       frm.txName.Text = "Ana María"
+                       Ui.Raise(frm.buSaveBook, "Click")
+                       Assert.Equal({"Ana María:600111222"}, Book("cont1"))
+                       Assert.Equal("Ana María", frm.lvBook.Items(0).Text)
+
+                       frm.lvBook.Items(0).Selected = True
+                       Ui.Raise(frm.buDelBook, "Click")
+                       Assert.Empty(Book("cont1"))
+                       Assert.Equal({Global.ZenviTro.My.Resources.Messages.Lack_name_address, Global.ZenviTro.My.Resources.Messages.Lack_number_address,
+                                     Global.ZenviTro.My.Resources.Messages.Confirm_delete_contact}, log.ToArray)
                    End Using
-                   Assert.Empty(Book("book3"))
                End Sub)
     End Sub
 
     <Fact>
-    Public Sub DeletesAllTheContacts()
+    Public Sub BookPagesByTheRowsTheListShowsAndDeleteAllEmptiesIt()
         Ui.Run(Sub()
-                   Dim frm As frmMain = OpenBook("book4", 5)
+                   Dim frm As frmMain = OpenBook("cont2", Enumerable.Range(1, 60).Select(Function(i) "C" & i.ToString("00")).ToArray)
+                   Ui.Raise(frm.buLoadBook, "Click")
+                   Dim iRows As Integer = frm.lvBook.Items.Count
+                   Assert.InRange(iRows, 2, 29)
+                   Assert.Equal("Contactos 1 a " & iRows & " de 60", frm.lblBook.Text)
+                   Ui.Raise(frm.buNextBook, "Click")
+                   Assert.Equal("Contactos " & (iRows + 1) & " a " & (2 * iRows) & " de 60", frm.lblBook.Text)
+                   Assert.Equal("C" & (iRows + 1).ToString("00"), frm.lvBook.Items(0).Text)
+                   Ui.Raise(frm.buLastBook, "Click")
+                   Assert.Equal("C60", frm.lvBook.Items(frm.lvBook.Items.Count - 1).Text)
+
                    Using log = Ui.AnswerDialogs(Function(f) DialogResult.Yes)
                        Ui.Raise(frm.buDelAllContacts, "Click")
-                       Assert.Equal(M.Sure_delete_all_contacts, log.Single)
+                       Assert.Equal(Global.ZenviTro.My.Resources.Messages.Sure_delete_all_contacts, log.Single)
                    End Using
-                   Assert.Empty(Book("book4"))
-                   Assert.Equal(0, frm.lvBook.Items.Count)
+                   Assert.Empty(Book("cont2"))
+                   Assert.Equal("Contactos 0 a 0 de 0", frm.lblBook.Text)
                End Sub)
     End Sub
 
     <Fact>
-    Public Sub ImportsTheCheckedRowsOfATextFile()
+    Public Sub ImportFromATextFileAddsTheCheckedRows()
         Ui.Run(Sub()
-                   Dim frm As frmMain = OpenBook("book5", 1)
-                   Dim strFile As String = Path.Combine(strDir, "nuevos.txt")
-                   File.WriteAllText(strFile, "Ana" & vbTab & "611111111" & vbCrLf & "Berta" & vbTab & "622222222" & vbCrLf & "Carlos" & vbTab & "633333333" & vbCrLf)
+                   Dim frm As frmMain = OpenBook("cont3", "Ana")
+                   Dim strFile As String = HomeFile("import.txt", "Berta" & vbTab & "600111333" & vbCrLf & "Luis" & vbTab & "600111444" & vbCrLf)
                    Using log = Ui.AnswerDialogs(Function(f)
-                                                    If TypeOf f Is frmImportData AndAlso CType(f, frmImportData).txFile.Text = "" Then
+                                                    If TypeOf f Is frmImportData Then
                                                         CType(f, frmImportData).txFile.Text = strFile
-                                                        CType(f.AcceptButton, Button).PerformClick()
-                                                    ElseIf TypeOf f Is frmImportSelection AndAlso CType(f, frmImportSelection).lvContacts.Items(1).Checked Then
-                                                        CType(f, frmImportSelection).lvContacts.Items(1).Checked = False
-                                                        CType(f.AcceptButton, Button).PerformClick()
+                                                        CType(Ui.Field(f, "_buAccept"), Button).PerformClick()
+                                                    ElseIf TypeOf f Is frmImportSelection Then
+                                                        CType(f, frmImportSelection).lvContacts.Items.Cast(Of ListViewItem).Single(Function(lvi) lvi.Text = "Luis").Checked = False
+                                                        CType(Ui.Field(f, "_buAccept"), Button).PerformClick()
                                                     End If
                                                     Return DialogResult.None
                                                 End Function)
                        Ui.Raise(frm.buImportData, "Click")
-                       Assert.Empty(log)
                    End Using
-                   Assert.Equal({"C01=600000001", "Ana=611111111", "Carlos=633333333"}, Book("book5"))
-                   Assert.Equal(3, frm.lvBook.Items.Count)
+                   Assert.Equal({"Ana:600000001", "Berta:600111333"}, Book("cont3"))
                End Sub)
     End Sub
 
     <Fact>
-    Public Sub ExportsALineAContact()
+    Public Sub ImportFromTheExcelAndOutlookStandIns()
         Ui.Run(Sub()
-                   Dim frm As frmMain = OpenBook("book6", 3)
-                   Dim strFile As String = Path.Combine(strDir, "agenda.csv")
-                   Using log = Ui.AnswerDialogs(Function(f) TypeFileName(f, strFile))
-                       Ui.Raise(frm.buExportData, "Click")
-                       Assert.Equal(M.Export_data_OK, log.Single)
+                   Dim frm As frmMain = OpenBook("cont4")
+                   Dim strXls As String = HomeFile("libro.xls", "Nombre;Móvil" & vbCrLf & "Berta;600111333" & vbCrLf & "Luis;600111444" & vbCrLf)
+                   Environment.SetEnvironmentVariable("OUTLOOK_CONTACTS", HomeFile("Contactos.txt", "Eva" & vbTab & "600111555" & vbCrLf & "Sin móvil" & vbTab & vbCrLf))
+                   Using log = Ui.AnswerDialogs(Function(f)
+                                                    If TypeOf f Is frmImportSelection Then CType(Ui.Field(f, "_buAccept"), Button).PerformClick() : Return DialogResult.None
+                                                    ' The sheet, names in A and numbers in B as offered, Outlook's folder; the first row holds titles.
+                                                    If TypeOf f Is frmDialog Then Return DialogResult.OK
+                                                    If f.GetType.Name = "DialogForm" Then Return Ui.AnswerFileDialog(f, strXls)
+                                                    Return DialogResult.Yes
+                                                End Function)
+                       Ui.Raise(frm.buLoadBookExcelAsistente, "Click")
+                       Assert.Equal({"Berta:600111333", "Luis:600111444"}, Book("cont4"))
+                       Ui.Raise(frm.buLoadBookOutlookAsistente, "Click")
+                       Assert.Equal(Global.ZenviTro.My.Resources.Messages.Ask_first_row_with_headers, log.Single)
                    End Using
-                   Assert.Equal({"C01;600000001", "C02;600000002", "C03;600000003"}, File.ReadAllLines(strFile))
+                   Assert.Equal({"Berta:600111333", "Luis:600111444", "Eva:600111555"}, Book("cont4"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExportWritesOneLinePerContact()
+        Ui.Run(Sub()
+                   Dim frm As frmMain = OpenBook("cont5", "Ana", "Berta")
+                   For Each pair In {Tuple.Create(1, "book.txt", vbTab), Tuple.Create(2, "book.csv", ";")}
+                       Using log = Ui.AnswerDialogs(Function(f) Ui.AnswerFileDialog(f, HomeFile(pair.Item2), pair.Item1))
+                           Ui.Raise(frm.buExportData, "Click")
+                           Assert.Equal(Global.ZenviTro.My.Resources.Messages.Export_data_OK, log.Single)
+                       End Using
+                       Assert.Equal({"Ana" & pair.Item3 & "600000001", "Berta" & pair.Item3 & "600000002"}, IO.File.ReadAllLines(HomeFile(pair.Item2)))
+                   Next
                End Sub)
     End Sub
 

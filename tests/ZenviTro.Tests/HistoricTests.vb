@@ -92,7 +92,7 @@ Public Class HistoricTests
         End Using
     End Sub
 
-    <Fact(Skip:="Hangs in the full run after other file-dialog tests; passes alone")>
+    <Fact>
     Public Sub ExportWritesTheHeaderAndOneLinePerSMS()
         Ui.Run(Sub()
                    Dim frm As frmMain = OpenAfterSends("hist4", "uno", "dos")

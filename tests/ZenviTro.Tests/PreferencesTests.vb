@@ -5,14 +5,15 @@ Public Class PreferencesTests
     Private Function LoginAgain(ByVal frm As frmMain) As frmMain
         frm.Dispose()
         Dim frmNew As New frmMain
-        ' A failed login cancels the login window instead of waiting on it.
-        Using log = Ui.AnswerDialogs(Function(f) DialogResult.Cancel)
+        ' A failed login cancels the login window instead of waiting on it; a login the auto-connect
+        ' took (OK) may still show a moment under Mono, and is left to close.
+        Using log = Ui.AnswerDialogs(Function(f) If(f.DialogResult = DialogResult.OK, DialogResult.None, DialogResult.Cancel))
             frmNew.Show()
         End Using
         Return frmNew
     End Function
 
-    <Fact(Skip:="Fails now and then in the full run (the second login finds no login); to look into")>
+    <Fact>
     Public Sub ChangePasswordTakesTheNewOneAtTheNextLogin()
         Ui.Run(Sub()
                    Dim frm As frmMain = Ui.OpenMain("prefs1")

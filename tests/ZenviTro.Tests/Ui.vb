@@ -140,6 +140,9 @@ Public Module Ui
         If fd Is Nothing Then Return DialogResult.None
         Dim fnBox = Function(strName As String) GetType(FileDialog).GetField(strName, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(fd)
         If iType > 0 Then CType(fnBox("fileTypeComboBox"), ComboBox).SelectedIndex = iType - 1
+        ' It may show the desktop folder, which a user's home has and the tests' home lacks: it refuses
+        ' a name while the folder it shows is gone.
+        IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
         CType(fnBox("fileNameComboBox"), ComboBox).Text = strFile
         CType(fnBox("openSaveButton"), Button).PerformClick()
         Return DialogResult.None
