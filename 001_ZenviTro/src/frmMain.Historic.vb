@@ -125,8 +125,9 @@ Partial Public Class frmMain
         If sfdExportData.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Return
 
         dlgAddProgressBarValue = New AddProgressBarValue(AddressOf AddAtFrmProgressValue)
-        prProgress = New Threading.Thread(AddressOf ShowProgress)
-        prExecution = New Threading.Thread(AddressOf ExportSMSTo)
+        ' In the background, as the sends: a thread still waiting keeps no closing program alive.
+        prProgress = New Threading.Thread(AddressOf ShowProgress) With {.IsBackground = True}
+        prExecution = New Threading.Thread(AddressOf ExportSMSTo) With {.IsBackground = True}
         prExecution.Start(New Object() {New String() {"txt", "csv", "xls"}(sfdExportData.FilterIndex - 1),
                                         IIf(pnSMSMasivos.Visible, lSMSHistoricMassive, lSMSHistoric), sfdExportData.FileName})
     End Sub

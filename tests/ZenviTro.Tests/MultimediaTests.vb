@@ -6,8 +6,11 @@ Imports M = ZenviTro.My.Resources.Messages
 Public Class MultimediaTests
     Implements IDisposable
 
-    ''' <summary>A folder of the test's own: a 200x100 png, a 30x40 bmp and a wave sound of 2 s.</summary>
-    Private ReadOnly strDir As String = Path.Combine(Path.GetTempPath, "zt" & Guid.NewGuid.ToString("N").Substring(0, 8))
+    ''' <summary>
+    ''' A folder of the test's own: a 200x100 png, a 30x40 bmp and a wave sound of 2 s; in My Documents, the
+    ''' tests' home (test.sh makes one a run), not in the machine's crowded temp folder.
+    ''' </summary>
+    Private ReadOnly strDir As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "zt" & Guid.NewGuid.ToString("N").Substring(0, 8))
 
     Public Sub New()
         Directory.CreateDirectory(strDir)
@@ -28,13 +31,13 @@ Public Class MultimediaTests
         Directory.Delete(strDir, True)
     End Sub
 
-    ''' <summary>Opens the multimedia page and, in its tree, the folder through My PC and its drives, as a user does.</summary>
+    ''' <summary>Opens the multimedia page and, in its tree, the folder through My Documents, as a user does.</summary>
     Private Sub OpenFolder(ByVal frm As frmMain)
         frm.tcMain.SelectedTab = frm.tpMultimedia
         Dim tv As TreeView = frm.tvFoldersMultimedia
         Assert.True(Ui.WaitFor(Function() tv.Nodes.Count = 3))
         Dim fnHolds As Func(Of TreeNode, Boolean) = Function(tn) tn.Tag IsNot Nothing AndAlso (strDir = CStr(tn.Tag) OrElse strDir.StartsWith(CStr(tn.Tag).TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar))
-        Dim tnFolder As TreeNode = tv.Nodes(0)
+        Dim tnFolder As TreeNode = tv.Nodes(2)
         Do Until CStr(tnFolder.Tag) = strDir
             tnFolder.Expand()
             Dim tnParent As TreeNode = tnFolder
