@@ -17,7 +17,7 @@ Partial Public Class frmMain
         lblBook.Refresh()
         Utils.SetCursorWait()
         ' The columns first: the rows shown are measured with them.
-        FillLv(lvBook, New String() {"Column_Name", "Column_Number"}, New ListViewItem() {})
+        FillLvBook(lvBook, New Address() {})
         lvBook.FullRowSelect = True
         iShowBook = Math.Max(1, UiUtils.Form.Form.GetNumberItemsVisible(lvBook))
         Try
@@ -29,7 +29,7 @@ Partial Public Class frmMain
                 Return
             End If
             iStartBook = iStart
-            FillLv(lvBook, New String() {"Column_Name", "Column_Number"}, oBook.Addresses.Select(Function(adr) New ListViewItem(New String() {adr.Name, adr.Number}) With {.Tag = adr}))
+            FillLvBook(lvBook, oBook.Addresses)
         Catch ex As Exception
             Utils.ShowCritical(ex.Message)
         Finally

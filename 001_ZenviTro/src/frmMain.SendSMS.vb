@@ -58,12 +58,18 @@ Partial Public Class frmMain
     End Function
 
     ''' <summary>
-    ''' Fills lv with the address book: name and number, each item's Tag its Address.
+    ''' Fills lv with the address book.
     ''' </summary>
     Private Sub LoadBookInLv(ByVal lv As ListViewDrawed)
         Dim caBook As ColOfAddress = GetBook()
-        If caBook Is Nothing Then Return
-        FillLv(lv, New String() {"Column_Name", "Column_Number"}, caBook.Select(Function(adr) New ListViewItem(New String() {adr.Name, adr.Number}) With {.Tag = adr}))
+        If caBook IsNot Nothing Then FillLvBook(lv, caBook)
+    End Sub
+
+    ''' <summary>
+    ''' Fills lv with the contacts: name and number, each item's Tag its Address.
+    ''' </summary>
+    Private Sub FillLvBook(ByVal lv As ListViewDrawed, ByVal eBook As IEnumerable(Of Address))
+        FillLv(lv, New String() {"Column_Name", "Column_Number"}, eBook.Select(Function(adr) New ListViewItem(New String() {adr.Name, adr.Number}) With {.Tag = adr}))
     End Sub
 
     ''' <summary>
