@@ -144,7 +144,6 @@ Partial Class frmLogin
         'buOK
         '
         Me.buOK.BackColor = System.Drawing.Color.FromArgb(CType(CType(201, Byte), Integer), CType(CType(206, Byte), Integer), CType(CType(210, Byte), Integer))
-        Me.buOK.DialogResult = System.Windows.Forms.DialogResult.Cancel
         resources.ApplyResources(Me.buOK, "buOK")
         Me.HelpProvider1.SetHelpKeyword(Me.buOK, resources.GetString("buOK.HelpKeyword"))
         Me.HelpProvider1.SetHelpNavigator(Me.buOK, CType(resources.GetObject("buOK.HelpNavigator"), System.Windows.Forms.HelpNavigator))

@@ -32,21 +32,39 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub EmptyUserOrPasswordWarnsAndAsksNothing()
+    Public Sub RefusedAttemptsKeepTheLoginWindowUntilAGoodOne()
         Ui.Run(Sub()
-                   Call New TorsaNix.sms_Login().Cancel()
-                   Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(Utils.k_Registry, False)
-                   Using log = Ui.AnswerDialogs()
-                       Dim frm As New frmLogin
-                       CType(frm, Form).Show()
-                       frm.cbUsers.Text = ""
-                       frm.buOK.PerformClick()
-                       frm.cbUsers.Text = "start3"
-                       frm.txPass.Text = ""
-                       frm.buOK.PerformClick()
-                       Assert.Equal(New String() {Global.ZenviTro.My.Resources.Messages.User_needed, Global.ZenviTro.My.Resources.Messages.Password_needed}, log.ToArray)
-                       Assert.Null(TorsaNix.Globals.g_strLogin)
-                       frm.Dispose()
+                   Dim iAttempt As Integer = 0
+                   Dim bClicking As Boolean = False
+                   Dim strUserKept As String = Nothing
+                   ' Each attempt is typed and clicked on the login window that is still open; the click
+                   ' runs outside the poll, which then answers its message box.
+                   Using log = Ui.AnswerDialogs(Function(f)
+                                                    Dim frmL As frmLogin = TryCast(f, frmLogin)
+                                                    If frmL Is Nothing OrElse bClicking Then Return DialogResult.None
+                                                    bClicking = True
+                                                    frmL.BeginInvoke(New MethodInvoker(Sub()
+                                                                                           Select Case iAttempt
+                                                                                               Case 0 : frmL.cbUsers.Text = ""
+                                                                                               Case 1 : frmL.cbUsers.Text = "start3" : frmL.txPass.Text = ""
+                                                                                               Case 2 : strUserKept = frmL.cbUsers.Text : frmL.txPass.Text = "mala"
+                                                                                               Case 3 : frmL.txPass.Text = "clave"
+                                                                                           End Select
+                                                                                           iAttempt += 1
+                                                                                           frmL.buOK.PerformClick()
+                                                                                           bClicking = False
+                                                                                       End Sub))
+                                                    Return DialogResult.None
+                                                End Function)
+                       Dim frm As frmMain = Ui.OpenMain("start3", strPassword:="", bAutoConnect:=False)
+                       Assert.Equal(4, iAttempt)
+                       Assert.Equal("start3", strUserKept)
+                       Assert.Equal(3, log.Count)
+                       Assert.Equal(Global.ZenviTro.My.Resources.Messages.User_needed, log(0))
+                       Assert.Equal(Global.ZenviTro.My.Resources.Messages.Password_needed, log(1))
+                       Assert.StartsWith(TorsaNix.My.Translates.Messages.Validation_not_all_right, log(2))
+                       Assert.True(frm.Visible)
+                       Assert.NotNull(Ui.Field(frm, "valid"))
                    End Using
                End Sub)
     End Sub

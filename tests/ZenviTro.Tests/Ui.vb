@@ -33,12 +33,13 @@ Public Module Ui
 
     ''' <summary>
     ''' Logs in the user (an account of the stand-in with password "clave") through frmLogin's
-    ''' auto-connect and opens frmMain, as the program starts. Call it inside Run.
+    ''' auto-connect (or, without it, through the login window the test answers) and opens frmMain,
+    ''' as the program starts. Call it inside Run.
     ''' </summary>
-    Public Function OpenMain(ByVal strUser As String, Optional ByVal iCredit As Integer = 100, Optional ByVal strPassword As String = "clave") As frmMain
+    Public Function OpenMain(ByVal strUser As String, Optional ByVal iCredit As Integer = 100, Optional ByVal strPassword As String = "clave", Optional ByVal bAutoConnect As Boolean = True) As frmMain
         Gateway.AddAccount(strUser, "clave", iCredit, "Tienda")
         Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(Utils.k_Registry, False)
-        Utils.UpdateLoginRegistry(strUser, strPassword, True, "Castellano", False, False)
+        Utils.UpdateLoginRegistry(strUser, strPassword, bAutoConnect, "Castellano", False, False)
         Dim frm As New frmMain
         lMainWindows.Add(frm)
         frm.Show()
