@@ -232,7 +232,7 @@ Partial Public Class frmMain
     ''' A button's Tag is 1 while it can act: Stop while a sound plays, Previous and Next when the list has one.
     ''' </summary>
     Private Sub SetSoundButtons(ByVal bPlaying As Boolean)
-        Dim iIndex As Integer = IIf(lvFilesSounds.SelectedIndices.Count = 0, -1, lvFilesSounds.SelectedIndices(0))
+        Dim iIndex As Integer = If(lvFilesSounds.SelectedIndices.Count = 0, -1, lvFilesSounds.SelectedIndices(0))
         buStopSnd.Tag = IIf(bPlaying, 1, 0)
         buPreviousSnd.Tag = IIf(iIndex > 0, 1, 0)
         buNextSnd.Tag = IIf(iIndex >= 0 AndAlso iIndex < lvFilesSounds.Items.Count - 1, 1, 0)

@@ -20,10 +20,15 @@ Public Class MultimediaTests
         Using bmp As New Bitmap(30, 40)
             bmp.Save(Path.Combine(strDir, "icono.bmp"), Imaging.ImageFormat.Bmp)
         End Using
-        Using bw As New BinaryWriter(File.Create(Path.Combine(strDir, "tono.wav")))
-            bw.Write("RIFF".ToCharArray) : bw.Write(36 + 16000) : bw.Write("WAVEfmt ".ToCharArray) : bw.Write(16)
+        WriteWave("tono.wav", 2)
+    End Sub
+
+    ''' <summary>A wave sound of the seconds given (8000 bytes a second) in the test's folder.</summary>
+    Private Sub WriteWave(ByVal strName As String, ByVal iSeconds As Integer)
+        Using bw As New BinaryWriter(File.Create(Path.Combine(strDir, strName)))
+            bw.Write("RIFF".ToCharArray) : bw.Write(36 + 8000 * iSeconds) : bw.Write("WAVEfmt ".ToCharArray) : bw.Write(16)
             bw.Write(CShort(1)) : bw.Write(CShort(1)) : bw.Write(8000) : bw.Write(8000) : bw.Write(CShort(1)) : bw.Write(CShort(8))
-            bw.Write("data".ToCharArray) : bw.Write(16000) : bw.Write(New Byte(15999) {})
+            bw.Write("data".ToCharArray) : bw.Write(8000 * iSeconds) : bw.Write(New Byte(8000 * iSeconds - 1) {})
         End Using
     End Sub
 
@@ -132,6 +137,38 @@ Public Class MultimediaTests
                    Assert.InRange(iStopped, 1, 1999)
                    Assert.Equal(iStopped, fnPosition())
                    Assert.False(CType(Ui.Field(snd, "tim"), Timer).Enabled)
+                   Close(frm)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NextPreviousAndAClickChooseAnotherSoundAndPlayIt()
+        WriteWave("corto.wav", 1)
+        WriteWave("largo.wav", 3)
+        Ui.Run(Sub()
+                   Dim frm As frmMain = Ui.OpenMain("multimedia6")
+                   OpenFolder(frm)
+                   Ui.Raise(frm.pbPolitonos, "Click")
+                   Dim lv As ListView = frm.lvFilesSounds
+                   Assert.True(Ui.WaitFor(Function() lv.Items.Count = 3))
+                   Dim snd As Object = Ui.Field(frm, "snd")
+                   ' The sound playing is the one chosen: its length (ms) is the duration its row shows (s).
+                   Dim fnChosenPlays As Action(Of Integer) = Sub(iIndex)
+                                                                 Assert.Equal(New Integer() {iIndex}, lv.SelectedIndices.Cast(Of Integer))
+                                                                 Assert.Equal(CStr(Val(lv.Items(iIndex).SubItems(4).Text) * 1000), snd.Length)
+                                                             End Sub
+                   lv.Items(0).Selected = True
+                   Assert.Equal({0, 1}, {frm.buPreviousSnd.Tag, frm.buNextSnd.Tag})
+                   frm.buNextSnd.PerformClick()
+                   fnChosenPlays(1)
+                   Assert.Equal({1, 1}, {frm.buPreviousSnd.Tag, frm.buNextSnd.Tag})
+                   lv.Items(2).Selected = True
+                   Assert.Equal({1, 0}, {frm.buPreviousSnd.Tag, frm.buNextSnd.Tag})
+                   frm.buPlaySnd.PerformClick()
+                   fnChosenPlays(2)
+                   frm.buPreviousSnd.PerformClick()
+                   fnChosenPlays(1)
+                   frm.buStopSnd.PerformClick()
                    Close(frm)
                End Sub)
     End Sub
