@@ -169,7 +169,6 @@ Partial Class frmImportData
         '
         resources.ApplyResources(Me.buAccept, "buAccept")
         Me.buAccept.BackColor = System.Drawing.Color.FromArgb(CType(CType(201, Byte), Integer), CType(CType(206, Byte), Integer), CType(CType(210, Byte), Integer))
-        Me.buAccept.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.buAccept.Name = "buAccept"
         Me.buAccept.UseVisualStyleBackColor = True
         '

@@ -59,8 +59,8 @@ Public Class frmImportData
             If strContent = Nothing Then
                 Throw New Exception(My.Resources.Messages.Content_file_not_valid)
             End If
-            ' Split only on CRLF, so a trailing CRLF adds one empty address.
-            Dim sLines As String() = strContent.Split(New String() {vbCrLf}, StringSplitOptions.None)
+            ' Each line ends with CRLF or LF, so a trailing line end adds one empty address.
+            Dim sLines As String() = strContent.Split(New String() {vbCrLf, vbLf}, StringSplitOptions.None)
             For Each sLine As String In sLines
                 Dim newAddress As New Address
                 Try

@@ -83,11 +83,21 @@ Public Class ContactsTests
     Public Sub ImportFromATextFileAddsTheCheckedRows()
         Ui.Run(Sub()
                    Dim frm As frmMain = OpenBook("cont3", "Ana")
-                   Dim strFile As String = HomeFile("import.txt", "Berta" & vbTab & "600111333" & vbCrLf & "Luis" & vbTab & "600111444" & vbCrLf)
+                   ' A line ends with LF, as text files are made here, the other with CRLF.
+                   Dim strFile As String = HomeFile("import.txt", "Berta" & vbTab & "600111333" & vbLf & "Luis" & vbTab & "600111444" & vbCrLf)
+                   Dim strTyped As String = ""
+                   Dim bClicking As Boolean = False
                    Using log = Ui.AnswerDialogs(Function(f)
-                                                    If TypeOf f Is frmImportData Then
-                                                        CType(f, frmImportData).txFile.Text = strFile
-                                                        CType(Ui.Field(f, "_buAccept"), Button).PerformClick()
+                                                    If TypeOf f Is frmImportData AndAlso Not bClicking Then
+                                                        ' First no file, and so no separator, then, on the window still open, the file;
+                                                        ' the click runs outside the poll, which then answers its message box.
+                                                        bClicking = True
+                                                        f.BeginInvoke(New MethodInvoker(Sub()
+                                                                                            CType(f, frmImportData).txFile.Text = strTyped
+                                                                                            strTyped = strFile
+                                                                                            CType(Ui.Field(f, "_buAccept"), Button).PerformClick()
+                                                                                            bClicking = False
+                                                                                        End Sub))
                                                     ElseIf TypeOf f Is frmImportSelection Then
                                                         CType(f, frmImportSelection).lvContacts.Items.Cast(Of ListViewItem).Single(Function(lvi) lvi.Text = "Luis").Checked = False
                                                         CType(Ui.Field(f, "_buAccept"), Button).PerformClick()
@@ -95,6 +105,7 @@ Public Class ContactsTests
                                                     Return DialogResult.None
                                                 End Function)
                        Ui.Raise(frm.buImportData, "Click")
+                       Assert.Equal(Global.ZenviTro.My.Resources.Messages.Separator_needed, log.Single)
                    End Using
                    Assert.Equal({"Ana:600000001", "Berta:600111333"}, Book("cont3"))
                End Sub)
