@@ -139,8 +139,16 @@ Public Class sms_getFolderContent
             Throw New Exception(My.Translates.Messages.Not_folder_content_loaded_with_errors + vbCrLf + ex.Message)
         End Try
 
-        ' Any failure here, including the Done check below, is rethrown with the folder-content
-        ' message and the translated errors appended.
+        ' Done is checked before any payload node is read, so a refused call reports the gateway's
+        ' translated error.
+        Me.GetCommonValues(navXMLNavig)
+
+        If Not Done Then
+            Throw New Exception(My.Translates.Messages.Not_folder_content_loaded + Me.ErrxTranslated())
+        End If
+
+        ' Any failure while reading the messages is rethrown with the folder-content message and
+        ' the translated errors appended.
         Try ' questo codice dipende dalla traduzione
             nMsgs = navXMLNavig.SelectSingleNode("nMsgs").Value
             Dim iterMesg As XPathNodeIterator = navXMLNavig.Select("msgs/msg")
@@ -187,13 +195,6 @@ Public Class sms_getFolderContent
             RStart = navXMLNavig.SelectSingleNode("start").Value
             RShow = navXMLNavig.SelectSingleNode("show").Value
             REnd = navXMLNavig.SelectSingleNode("end").Value
-            ' Status fields are read after the message list, so Done is checked only once parsing
-            ' has succeeded.
-            Me.GetCommonValues(navXMLNavig)
-
-            If Not Done Then
-                Throw New Exception(My.Translates.Messages.Not_folder_content_loaded + Me.ErrxTranslated())
-            End If
 
         Catch ex As Exception
             Throw New Exception(My.Translates.Messages.Not_folder_content_loaded + vbCrLf + ex.Message + Me.ErrxTranslated())

@@ -133,9 +133,14 @@ Public Class sms_getProgrammed
         Catch ex As Exception
             Throw New System.Exception(My.Translates.Messages.Not_folder_content_loaded_with_errors & vbCrLf & ex.Message)
         End Try
+        ' Done is checked before any payload node is read, so a refused call reports the
+        ' gateway's translated error.
+        Call GetCommonValues(oNav)
+        If Not Done Then
+            Throw New System.Exception(My.Translates.Messages.Not_folder_content_loaded & ErrxTranslated(True))
+        End If
         ' Any exception in this block is caught below and rethrown with
-        ' Not_folder_content_loaded and ErrxTranslated appended. This includes the one thrown
-        ' when Done is false.
+        ' Not_folder_content_loaded and ErrxTranslated appended.
         Try
             nMsgs = oNav.SelectSingleNode("nMsgs").Value
             Dim Msgs As XPath.XPathNodeIterator = oNav.Select("msgs/msg")
@@ -151,7 +156,7 @@ Public Class sms_getProgrammed
                 oSMS.Id = Msgs.Current.SelectSingleNode("id").Value
                 oSMS.DateTimeSend = Msgs.Current.SelectSingleNode("date").Value
                 oSMS.Text = Msgs.Current.SelectSingleNode("text").Value
-                oSMS.Status = "Programado: " & Msgs.Current.SelectSingleNode("date_send").OuterXml
+                oSMS.Status = "Programado: " & Msgs.Current.SelectSingleNode("date_send").Value
                 oSMS.From = Msgs.Current.SelectSingleNode("from").Value
                 ' Copied onto every message before the sort below, which uses the items'
                 ' default comparison.
@@ -174,12 +179,6 @@ Public Class sms_getProgrammed
             RStart = oNav.SelectSingleNode("start").Value
             RShow = oNav.SelectSingleNode("show").Value
             REnd = oNav.SelectSingleNode("end").Value
-            ' Here the status is read only after the list is parsed. A parse failure reaches
-            ' the Catch before Done is looked at.
-            Call GetCommonValues(oNav)
-            If Not Done Then
-                Throw New System.Exception(My.Translates.Messages.Not_folder_content_loaded & ErrxTranslated(True))
-            End If
         Catch ex As Exception
             Throw New System.Exception(My.Translates.Messages.Not_folder_content_loaded & vbCrLf & ex.Message & ErrxTranslated(True))
         End Try

@@ -84,9 +84,20 @@ Public Class CallsTests
         Dim oProgrammed As New sms_getProgrammed
         oProgrammed.Execute(0, 10, 9)
         Assert.Equal("Mañana", oProgrammed.SMSs.Single().Text)
+        Assert.Matches("^Programado: [^<>]+$", oProgrammed.SMSs.Single().Status)
         Dim oFolder As New sms_getFolderContent
         oFolder.Execute(0, 10, 9)
         Assert.InRange(CDate(oFolder.SMSs.Single().DateTimeProgrammed), Now.AddMinutes(88), Now.AddMinutes(91))
+    End Sub
+
+    <Fact>
+    Public Sub RefusedMessageListsGiveTheGatewaysReason()
+        Dim acc = Login("rut")
+        acc.strPassword = "otra"
+        Dim ex = Assert.Throws(Of Exception)(Sub() Call New sms_getFolderContent().Execute(0, 10, 9))
+        Assert.Equal(Msg.Not_folder_content_loaded & vbCrLf & Err.ERROR_FAILED_LOGIN, ex.Message)
+        ex = Assert.Throws(Of Exception)(Sub() Call New sms_getProgrammed().Execute(0, 10, 9))
+        Assert.Equal(Msg.Not_folder_content_loaded & vbCrLf & Err.ERROR_FAILED_LOGIN, ex.Message)
     End Sub
 
     <Fact>
