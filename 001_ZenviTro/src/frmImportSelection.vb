@@ -70,19 +70,6 @@ Public Class frmImportSelection
                 lAddress.Remove(aRemove.Item(0))
                 aRemove.RemoveAt(0)
             Loop
-
-            UiUtils.Form.Form.ChangeColumnsLvText(Me, Nothing, Nothing)
-
-            .AutoResizeColumns()
-
-            Dim nTotal_w_lvColHeader As Integer = 0
-            For Each oColum As ColumnHeader In lvContacts.Columns
-                nTotal_w_lvColHeader += oColum.Width
-            Next
-            'Si la diferencia de anchos que hay entre los items en el listview y el anchoForm es positiva, entonces reducimos esa diferencia
-            If nTotal_w_lvColHeader + UiUtils.Form.Form.GetDimensionsElement(UiUtils.Form.Form.eSystemMetricsOf.SM_CXVSCROLL) + 4 > lvContacts.Width Then
-                Me.Width += (nTotal_w_lvColHeader + UiUtils.Form.Form.GetDimensionsElement(UiUtils.Form.Form.eSystemMetricsOf.SM_CXVSCROLL) + 4 - lvContacts.Width)
-            End If
         End With
 
         ' Only OK keeps the import, and buAccept_Click is what sets it. Cancel, Esc or closing the
@@ -97,6 +84,25 @@ Public Class frmImportSelection
             lAddress.Clear()
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' The titles and widths of the columns are set once the window has made its controls: a list
+    ''' whose own window is made before them (AutoResizeColumns asks for it) shows no header under Mono.
+    ''' </summary>
+    Private Sub frmImportSelection_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        UiUtils.Form.Form.ChangeColumnsLvText(Me, Nothing, Nothing)
+
+        lvContacts.AutoResizeColumns()
+
+        Dim nTotal_w_lvColHeader As Integer = 0
+        For Each oColum As ColumnHeader In lvContacts.Columns
+            nTotal_w_lvColHeader += oColum.Width
+        Next
+        'Si la diferencia de anchos que hay entre los items en el listview y el anchoForm es positiva, entonces reducimos esa diferencia
+        If nTotal_w_lvColHeader + UiUtils.Form.Form.GetDimensionsElement(UiUtils.Form.Form.eSystemMetricsOf.SM_CXVSCROLL) + 4 > lvContacts.Width Then
+            Me.Width += (nTotal_w_lvColHeader + UiUtils.Form.Form.GetDimensionsElement(UiUtils.Form.Form.eSystemMetricsOf.SM_CXVSCROLL) + 4 - lvContacts.Width)
+        End If
     End Sub
 
     Private Sub buAccept_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles buAccept.Click
