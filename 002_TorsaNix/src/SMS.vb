@@ -173,11 +173,11 @@ Public Class SMS
                     Select Case eSortBy
                         Case Globals.eSortType.Destinatario
                             ' Recipients are compared through the text of ColOfAddress.ToString.
-                            iRetorno = addDestinatario.ToString.CompareTo(obj.Destinatario.ToString)
+                            iRetorno = String.Compare(addDestinatario.ToString, obj.Destinatario.ToString)
                         Case Globals.eSortType.From
-                            iRetorno = strFrom.CompareTo(obj.From)
+                            iRetorno = String.Compare(strFrom, obj.From)
                         Case Globals.eSortType.Text
-                            iRetorno = strText.CompareTo(obj.Text)
+                            iRetorno = String.Compare(strText, obj.Text)
                     End Select
                     ' Qua ci sono varos casi: di igualità o meno uguale ho anche castiin al dateTime per confrontare
                     If iRetorno = 0 Then
@@ -188,7 +188,7 @@ Public Class SMS
                     End If
             End Select
         Catch ex As Exception
-            ' On any exception, including a Nothing obj or field, this message ranks before obj
+            ' On any exception, including a Nothing obj, this message ranks before obj
             ' and is never reported equal.
             Return -1 ' la uguaglianza amesso non é possibile -> peggio tornare un valore
         End Try

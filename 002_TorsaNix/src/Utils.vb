@@ -5,7 +5,7 @@ Public Module Utils
    Public Const K_strSeparatorDestinatarios As String = ","
 
 
-   Public Const GSM7Alphabet As String = "@£$¥èéùìòÇØøÅåΔ_ΦΓΛΩΠΨΣΘΞ^{}\[~]| €ÆæßÉ!""#¤%&'()*+,-./0123456789:;<=>?¡ABCDEFGHIJKLMNOPQRSTUVWXYZÄÖÑÜ§¿abcdefghijklmnopqrstuvwxyzäöñüà"
+   Public Const GSM7Alphabet As String = "@£$¥èéùìòÇØøÅåΔ_ΦΓΛΩΠΨΣΘΞ^{}\[~]| €ÆæßÉ!""#¤%&'()*+,-./0123456789:;<=>?¡ABCDEFGHIJKLMNOPQRSTUVWXYZÄÖÑÜ§¿abcdefghijklmnopqrstuvwxyzäöñüà" & vbLf & vbCr
 
    Friend Function GetXMLRequestPOSTMethod(ByVal strFunctionName As String, ByVal Params As List(Of Parametro)) As Xml.XmlNodeList
 
@@ -54,6 +54,8 @@ Public Module Utils
            Throw New Exception(My.Translates.Messages.Not_load_XML)
        Catch ex As Exception
            Throw ex
+       Finally
+           xmlResponse.Close()
        End Try
    End Function
 
@@ -130,7 +132,7 @@ Public Module Utils
    End Function
 
    Public Function IsTfnoNumberCorrect(ByVal strText As String) As Boolean
-       Dim rgx As New Regex("(?<symbol>\+?)(?<cc>34)*(?<number>[67]\d{8})(.*)", RegexOptions.ExplicitCapture)
+       Dim rgx As New Regex("(?<symbol>\+?)(?<cc>34)*(?<number>[67]\d{8})$", RegexOptions.ExplicitCapture)
 
        Dim strResult() As String = rgx.Split(strText)
        If strResult(0) = Nothing And strText.Length < 13 Then
@@ -163,7 +165,9 @@ Public Module Utils
    ''' A String that contains the MIME code for the file.
    ''' </returns>
    Friend Function GetEncodedFile(ByVal strPathFile As String) As String
-       System.Console.Write(System.IO.File.OpenText(strPathFile))
+       Using srFile As System.IO.StreamReader = System.IO.File.OpenText(strPathFile)
+           System.Console.Write(srFile)
+       End Using
        Dim byImg() As Byte = System.IO.File.ReadAllBytes(strPathFile)
        Return Convert.ToBase64String(byImg)
    End Function
@@ -198,6 +202,7 @@ Public Module Utils
    End Function
 
    Public Function ReplacePhpChars(ByVal str As String) As String
+       If str = Nothing Then Return str
        Return (str.Replace("\\", "\").Replace("\'", "'").Replace("\""", """"))
    End Function
 

@@ -56,6 +56,7 @@ Public Class RulesTests
     <InlineData("1€ {x}", False, 9, TriState.True)>
     <InlineData("1€ {x}", True, 6, TriState.True)>
     <InlineData("Привет", False, 6, TriState.False)>
+    <InlineData("Hola" & vbCrLf & "Ana", False, 9, TriState.UseDefault)>
     Public Sub TextLengthAndAlphabet(strText As String, bUnicode As Boolean, iLength As Integer, eGsm As TriState)
         Assert.Equal(iLength, Utils.GetTextLengthPHP(strText, bUnicode, lDoubleChars))
         Assert.Equal(eGsm, Utils.IsContentGSMValid(strText, lDoubleChars))
