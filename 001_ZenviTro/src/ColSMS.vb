@@ -130,11 +130,11 @@ Public Class UtilsSMS
             Globals.lColSMS.Col.Add(smsAux)
         End While
 
-        ' Date order is kept as returned. Other keys are sorted, then reversed for descending.
+        ' Date order is kept as returned. Other keys are sorted. Either is reversed for descending.
         If iSortSMS <> TorsaNix.Globals.eSortType.DateTime Then
             Globals.lColSMS.Col.Sort()
-            If bDescendent Then Globals.lColSMS.Col.Reverse()
         End If
+        If bDescendent Then Globals.lColSMS.Col.Reverse()
 
         ' A new filter, sort or direction changes the list, so paging restarts at 0.
         If Not Globals.lColSMS Is Nothing AndAlso Not TorsaNix.Utils.EqualsFilterXML(fltrOld, fltrSMS) Then

@@ -27,7 +27,7 @@ Public Class ListViewDrawed
     <StructLayout(LayoutKind.Sequential)> _
     Private Structure NMHDR
         Public hwndFrom As IntPtr
-        Public idFrom As Integer
+        Public idFrom As IntPtr
         Public code As Integer
     End Structure
 

@@ -405,6 +405,7 @@ Public Class MyDateTime
 
                 If dCont.Date = dSelected.Date Then
                     lD.BackColor = BackColorSelectedDay
+                    lD.ForeColor = ForeColorSelectedDay
                 Else
                     lD.BackColor = Color.Transparent
                 End If
@@ -425,6 +426,9 @@ Public Class MyDateTime
         Me.nudYear.Visible = False
         ' Today cannot be picked when it is before the minimum.
         If Now.Date.Date < dMininum.Date Then Exit Sub
+        Dim cancel As Boolean = False
+        If Now.Date <> dSelected.Date Then RaiseEvent DateValueChanged(Me, cancel)
+        If cancel Then Exit Sub
         dSelected = Now
 
         SetValidDate()

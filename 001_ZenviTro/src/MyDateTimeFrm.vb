@@ -429,6 +429,7 @@ Public Class MyDateTimeFrm
 
                     If MyDate.Date = dSelected.Date Then
                         lbl.BackColor = BackColorSelectedDay
+                        lbl.ForeColor = ForeColorSelectedDay
                     Else
                         lbl.BackColor = Color.Transparent
                     End If
@@ -451,6 +452,9 @@ Public Class MyDateTimeFrm
         nudYear.Visible = False
         ' Today is ignored when it falls before the minimum date.
         If Now.Date.Date < dMininum.Date Then Return
+        Dim bStopDate As Boolean = False
+        If Now.Date <> dSelected.Date Then RaiseEvent DateValueChanged(Me, bStopDate)
+        If bStopDate = True Then Return
         dSelected = Now
         SetValidDate()
     End Sub

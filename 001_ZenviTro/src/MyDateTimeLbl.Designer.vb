@@ -9,6 +9,7 @@ Partial Class MyDateTimeLbl
         If disposing AndAlso components IsNot Nothing Then
             components.Dispose()
         End If
+        If disposing Then fDateForm.Dispose()
         MyBase.Dispose(disposing)
     End Sub
 

@@ -94,10 +94,15 @@ Public Class SpecialListView
     Public Sub ClearItems()
 
         ttImage.RemoveAll()
+        ' Disposing a panel takes it out of the list, with its labels and picture.
+        Do While Me.Controls.Count > 0
+            Me.Controls(0).Dispose()
+        Loop
         Me.Controls.Clear()
         ' The next item starts again at the top. Clearing also removes the designer's sample
         ' panels.
         Me.iTopPanel = 0
+        Me.ctrlLastSelected = Nothing
 
     End Sub
 
@@ -122,8 +127,8 @@ Public Class SpecialListView
 
         ' -- Variables --
         Dim iTop As Integer
-        ' The width comes from iMaxWidth, which is set only in SizeChanged.
-        Dim pnItem As Panel = CreatePanel(0, iTopPanel, TypePanel.Item)
+        ' The width comes from iMaxWidth, which SizeChanged sets. The top is moved by the scroll.
+        Dim pnItem As Panel = CreatePanel(0, iTopPanel + Me.AutoScrollPosition.Y, TypePanel.Item)
         '---------
 
         Me.CreatePictureBox(it, pnItem)
@@ -136,6 +141,10 @@ Public Class SpecialListView
         Next
 
         ' -- Etiquetas --
+        ' A picture taller than the labels sets the height.
+        For Each ctrl As Control In pnItem.Controls
+            iTop = Math.Max(iTop, ctrl.Bottom + 3)
+        Next
         pnItem.Height = iTop + 3
         pnItem.Name = "Panel" & Me.Controls.Count
         pnItem.BackColor = it.BackColor
@@ -145,6 +154,8 @@ Public Class SpecialListView
         ' -- Valores Generales --
         Me.iTopPanel += pnItem.Height + iHeightBetweenItems
         Me.AutoScroll = Me.iTopPanel > Me.ClientSize.Height
+        ' The widths leave room for a scrollbar just shown, as on a resize.
+        Me.SpecialListView_SizeChanged(Me, EventArgs.Empty)
 
         ' The separator fills the gap that was already added to iTopPanel, directly below the
         ' item.

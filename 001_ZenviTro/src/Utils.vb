@@ -650,7 +650,7 @@ Module Utils
       ' False.
       For ir As Integer = 1 To rg.SpecialCells(11).Row
         For ic As Integer = 1 To rg.SpecialCells(11).Column
-          If ir = 1 AndAlso bExcludeFirstRow = True Then
+          If ir = 1 AndAlso bExcludeFirstRow = False Then
 
           ElseIf ir <= 1 Then
             Continue For
@@ -750,7 +750,7 @@ Module Utils
       iRes += (iChar + 1)
       strIn = strIn.Substring(iChar + 1)
       i += 1
-      iChar = strIn.IndexOf(strWhat, iSince)
+      iChar = strIn.IndexOf(strWhat)
     Loop
     iRes += (iChar + 1)
 

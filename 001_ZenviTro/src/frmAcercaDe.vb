@@ -27,5 +27,6 @@ Public Class frmAcercaDe
         oP.StartInfo.FileName = sender.text
         oP.StartInfo.WindowStyle = ProcessWindowStyle.Normal
         oP.Start()
+        oP.Dispose()
     End Sub
 End Class

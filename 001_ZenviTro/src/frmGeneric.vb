@@ -166,11 +166,13 @@ Public Class frmGeneric
             Dim szTxt As SizeF = .MeasureString(sender.text, sender.Font)
             ' The shadows are drawn at +2 and +1 before the text at 0, so the text ends on top.
             ' For a height of 21 and a text height of 13, the top is 21/2 - 13/2 = 4.
-            .DrawString(sender.text, sender.Font, New SolidBrush(Color.FromArgb(149, 153, 156)), StartPosition + 2, 0 + (sender.Height / 2) - (szTxt.Height / 2) + 2)
-            .DrawString(sender.text, sender.Font, New SolidBrush(Color.FromArgb(101, 103, 105)), StartPosition + 1, 0 + (sender.Height / 2) - (szTxt.Height / 2) + 1)
+            Using brShadow2 As New SolidBrush(Color.FromArgb(149, 153, 156)), brShadow1 As New SolidBrush(Color.FromArgb(101, 103, 105)), brText As New SolidBrush(sender.ForeColor)
+                .DrawString(sender.text, sender.Font, brShadow2, StartPosition + 2, 0 + (sender.Height / 2) - (szTxt.Height / 2) + 2)
+                .DrawString(sender.text, sender.Font, brShadow1, StartPosition + 1, 0 + (sender.Height / 2) - (szTxt.Height / 2) + 1)
 
-            szTxt = .MeasureString(sender.text, sender.Font)
-            .DrawString(sender.text, sender.Font, New SolidBrush(sender.ForeColor), StartPosition, 0 + (sender.Height / 2) - (szTxt.Height / 2))
+                szTxt = .MeasureString(sender.text, sender.Font)
+                .DrawString(sender.text, sender.Font, brText, StartPosition, 0 + (sender.Height / 2) - (szTxt.Height / 2))
+            End Using
         End With
     End Sub
 

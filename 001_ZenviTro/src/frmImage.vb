@@ -66,11 +66,13 @@ Public Class frmImage
                     im = Icon.ExtractAssociatedIcon(fiOrigin.FullName).ToBitmap
                 Catch ex2 As Exception
                     Utils.ShowCritical(ex2.Message)
+                    ' The window then shows the program's blank picture.
+                    im = My.Resources.FondoInfoGris
                 End Try
             End Try
-            'Si se estableció im, se guarda su origen, asi se podrá recuperar por si es posible modificarlo
-        Else : imOrigin = im.Clone
         End If
+        'Se guarda su origen, asi se podrá recuperar aunque el fichero ya no esté o no sea una imagen
+        imOrigin = im.Clone
 
         'Y guardar la imagen de referencia. Inmodificable por el usuario
         imShow = im.Clone
@@ -129,12 +131,16 @@ Public Class frmImage
         'Restaura la imagen original, lo cual significa regresar a la imagen origen PERO MANTENIENDO EL TAMAÑO
         Dim imAux As Image = Nothing
 
-        ' The memory copy is used only when the file is gone. Otherwise the picture is reloaded
-        ' from disk and cloned, so the file lock is released by the Dispose below.
+        ' The memory copy is used when the file is gone or is not an image. Otherwise the picture
+        ' is reloaded from disk and cloned, so the file lock is released by the Dispose below.
         If IO.File.Exists(fiOrigin.FullName) = False AndAlso imOrigin IsNot Nothing Then
             imAux = imOrigin.Clone
         Else
-            imAux = Image.FromFile(fiOrigin.FullName)
+            Try
+                imAux = Image.FromFile(fiOrigin.FullName)
+            Catch ex As Exception
+                imAux = imOrigin.Clone
+            End Try
         End If
         'TamañoSalida = window size -2
         sz = New Size(pnImage.Width - 2, pnImage.Height - 2)
@@ -257,7 +263,7 @@ Public Class frmImage
             End With
 
             'Y se crea una nueva imagen con los datos a cortar
-            Dim fi As New IO.FileInfo(fiOrigin.FullName.Replace(fiOrigin.Extension, iNews & fiOrigin.Extension))
+            Dim fi As New IO.FileInfo(fiOrigin.FullName.Substring(0, fiOrigin.FullName.Length - fiOrigin.Extension.Length) & iNews & fiOrigin.Extension)
             ' The leading "*" marks the window as unsaved, so FormClosing asks before it closes.
             ' The new form also keeps a memory copy, which lets Restore work without a file on
             ' disk.
@@ -314,7 +320,7 @@ Public Class frmImage
             'Mirar si ya existe
             If IO.File.Exists(sfdImage.FileName) Then
                 bOk = MsgBox(Utils.ReplaceTokens(My.Resources.Messages.Confirm_overwrite, sfdImage.FileName),
-                             MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question,
+                             MsgBoxStyle.YesNo + MsgBoxStyle.Question,
                              My.Resources.Forms.Save_image) = MsgBoxResult.Yes
             Else : bOk = True
             End If
@@ -442,6 +448,7 @@ Public Class frmImage
         graph.Dispose()
 
         'Preparar el nuevo formato
+        imShow.Dispose()
         imShow = imWork
         PutDimensions()
         Me.ShowImageAndSetZoom(szFinal) 'No hay porqué establecer las dimensiones
@@ -494,6 +501,7 @@ Public Class frmImage
         g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
         g.DrawImage(imShow, 0, 0, szSize.Width, szSize.Height)
         pbImage.Image = im2
+        If imForPaint IsNot Nothing Then imForPaint.Dispose()
         'MOVE PICTURE BOX to ZERO if the image is bigger than the panel. Centering is done in pbImage.SizeChanged.
         If szSize.Width > pnImage.Width AndAlso pbImage.Width < pnImage.Width Then
             ' A box larger than the panel starts at the origin so that scrolling covers all of it.

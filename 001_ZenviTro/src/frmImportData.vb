@@ -64,12 +64,11 @@ Public Class frmImportData
             For Each sLine As String In sLines
                 Dim newAddress As New Address
                 Try
-                    ' The String separator converts to a single Char here, so only its first
-                    ' character splits.
-                    newAddress.Name = (sLine.Split(strSep))(0)
+                    ' The whole separator splits, even one of several characters.
+                    newAddress.Name = (sLine.Split(New String() {strSep}, StringSplitOptions.None))(0)
                     ' A line without the separator throws on index 1 and keeps the whole line as
                     ' Name, with Number unset; "Shop;123" gives Name "Shop" and Number "123".
-                    newAddress.Number = (sLine.Split(strSep))(1)
+                    newAddress.Number = (sLine.Split(New String() {strSep}, StringSplitOptions.None))(1)
                 Catch ex As Exception
                     newAddress.Name = sLine
                 End Try
@@ -100,8 +99,7 @@ Public Class frmImportData
         'Verify content and check radio button for type of separated file
         Dim iDot As Integer = txFile.Text.LastIndexOf(".")
         If iDot < 0 Then Exit Sub
-        Dim Ext As String = txFile.Text.Substring(iDot)
-        ' Case-sensitive, so ".CSV" changes no selection.
+        Dim Ext As String = txFile.Text.Substring(iDot).ToLower
         If Ext = ".csv" Then
             rbPyC.Checked = True
         ElseIf Ext = ".txt" Then

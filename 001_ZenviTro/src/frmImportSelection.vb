@@ -18,8 +18,9 @@ Public Class frmImportSelection
             oSms_getAddressBook.Execute(0, 0, 0)
         Catch ex As Exception
             Utils.ShowCritical(ex.Message)
-            ' The address book could not be read, so the dialog is never shown and lAddress is
-            ' left exactly as passed in.
+            ' The address book could not be read, so the dialog is never shown and, as on Cancel,
+            ' lAddress is emptied.
+            lAddress.Clear()
             Exit Sub
         End Try
         lAddress.Sort()

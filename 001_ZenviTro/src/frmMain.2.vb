@@ -345,8 +345,12 @@ Partial Public Class frmMain
                 Me.Invoke(New Action(Of String)(AddressOf Utils.ShowCritical), My.Resources.Messages.Operation_not_executed_with_errors & vbCrLf & ex.Message)
             End Try
         Catch ex As Exception
-            ' Errors outside the inner Try blocks are only written to the console.
+            ' Errors outside the inner Try blocks are written to the console and, but for a
+            ' cancel, shown; a hidden Excel is closed.
             Console.WriteLine(ex.Message)
+            If xlWhenProgressBar IsNot Nothing Then xlWhenProgressBar.Quit()
+            xlWhenProgressBar = Nothing
+            If ex.Message <> My.Resources.Messages.Operation_cancelled Then Me.Invoke(New Action(Of String)(AddressOf Utils.ShowCritical), My.Resources.Messages.Operation_not_executed_with_errors & vbCrLf & ex.Message)
         Finally
             If prProgress IsNot Nothing Then prProgress.Abort()
             prProgress = Nothing

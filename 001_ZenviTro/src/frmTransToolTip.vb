@@ -124,11 +124,10 @@ Public Class frmTransToolTip
         'Add HashTable Name and the object
         Try
             ' Hashtable.Add throws on a key that is already present. The catch then replaces the
-            ' text, but only when the stored text is not Nothing. Handlers are attached on every
-            ' call, repeats included.
+            ' text. Handlers are attached on every call, repeats included.
             arr.Add(sender, str)
         Catch ex As Exception
-            If arr.Item(sender) IsNot Nothing Then
+            If arr.Contains(sender) Then
                 arr.Item(sender) = str
             End If
         End Try
@@ -196,7 +195,9 @@ Public Class frmTransToolTip
     Private Sub tmHide_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmHide.Tick
         tmHide.Enabled = False
         tmShow.Enabled = False
-        CreateGraphics.Clear(Color.Red)
+        Using g As Graphics = CreateGraphics()
+            g.Clear(Color.Red)
+        End Using
         Hide()
     End Sub
 
@@ -230,11 +231,13 @@ Public Class frmTransToolTip
         g.Clear(UpdateTransparencyKey())
 
         If iWeightShadow > 0 Then
-            g.DrawLine(New Pen(cShadowColor, iWeightShadow), 1 + iWeightBorder, szText.Height + iWeightBorder + iWeightShadow, _
-                                    szText.Width + iWeightBorder + iWeightShadow + CSng(iWeightShadow / 2), szText.Height + iWeightBorder + iWeightShadow)
+            Using penShadow As New Pen(cShadowColor, iWeightShadow)
+                g.DrawLine(penShadow, 1 + iWeightBorder, szText.Height + iWeightBorder + iWeightShadow, _
+                                        szText.Width + iWeightBorder + iWeightShadow + CSng(iWeightShadow / 2), szText.Height + iWeightBorder + iWeightShadow)
 
-            g.DrawLine(New Pen(cShadowColor, iWeightShadow), szText.Width + iWeightBorder + iWeightShadow, 1 + iWeightBorder, _
-                                    szText.Width + iWeightBorder + iWeightShadow, szText.Height + iWeightBorder + iWeightShadow + CSng(iWeightShadow / 2))
+                g.DrawLine(penShadow, szText.Width + iWeightBorder + iWeightShadow, 1 + iWeightBorder, _
+                                        szText.Width + iWeightBorder + iWeightShadow, szText.Height + iWeightBorder + iWeightShadow + CSng(iWeightShadow / 2))
+            End Using
         End If
 
         g.CompositingQuality = CompositingQuality.HighQuality
@@ -242,7 +245,9 @@ Public Class frmTransToolTip
         ' A pen is centred on its path, so starting at half the border weight keeps the whole
         ' stroke inside the form. With weight 2 the outline starts at 1 and the stroke covers 0
         ' through text width + 4.
-        g.DrawRectangle(New Pen(cBorderColor, iWeightBorder), CSng(iWeightBorder / 2), CSng(iWeightBorder / 2), szText.Width + iWeightBorder, szText.Height + iWeightBorder)
+        Using penBorder As New Pen(cBorderColor, iWeightBorder)
+            g.DrawRectangle(penBorder, CSng(iWeightBorder / 2), CSng(iWeightBorder / 2), szText.Width + iWeightBorder, szText.Height + iWeightBorder)
+        End Using
 
         g.FillRectangle(brBackBrush, iWeightBorder, iWeightBorder, szText.Width, szText.Height)
 
@@ -258,10 +263,10 @@ Public Class frmTransToolTip
     Private Function UpdateTransparencyKey() As Color
         ' Color.Equals treats a named colour and the same ARGB value as different, so Color.Red
         ' does not equal Color.FromArgb(255, 0, 0). A clashing key is replaced by the clashing
-        ' colour's red plus one, green 2 and blue 3. The shadow check then runs against that new
+        ' colour's red plus one (255 gives 0), green 2 and blue 3. The shadow check then runs against that new
         ' key.
-        If cBorderColor.Equals(TransparencyKey) Then TransparencyKey = Color.FromArgb(cBorderColor.R + 1, 2, 3)
-        If cShadowColor.Equals(TransparencyKey) Then TransparencyKey = Color.FromArgb(cShadowColor.R + 1, 2, 3)
+        If cBorderColor.Equals(TransparencyKey) Then TransparencyKey = Color.FromArgb((cBorderColor.R + 1) Mod 256, 2, 3)
+        If cShadowColor.Equals(TransparencyKey) Then TransparencyKey = Color.FromArgb((cShadowColor.R + 1) Mod 256, 2, 3)
 
         ' If a colour still clashes, the function exits with the default Color, Color.Empty, and
         ' Paint clears with that.

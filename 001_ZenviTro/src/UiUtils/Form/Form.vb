@@ -284,7 +284,7 @@ Module Form
         Next
     End Sub
 
-    Private Sub ChangeColumnsLvText(ByVal lv As ListViewDrawed)
+    Private Sub ChangeColumnsLvText(ByVal lv As System.Windows.Forms.ListView)
         Dim column As System.Windows.Forms.ColumnHeader
         For Each column In lv.Columns
             ' A column's Tag holds its resource key in My.Resources.Forms. Columns without a Tag
@@ -301,7 +301,7 @@ Module Form
             End If
         Next
         ' Widths are refit after the titles change length.
-        lv.AutoResizeColumns()
+        If TypeOf lv Is ListViewDrawed Then CType(lv, ListViewDrawed).AutoResizeColumns() Else lv.AutoResizeColumns(ColumnHeaderAutoResizeStyle.HeaderSize)
     End Sub
 
     Function GetNumberItemsVisible(ByVal lv As ListViewDrawed) As Integer

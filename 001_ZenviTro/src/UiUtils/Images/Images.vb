@@ -15,14 +15,20 @@ Module Images
     ''' A thumbnail of the standard size, with a white background and a 1-pixel gray border.
     ''' </summary>
     Public Function GetThumbImage(ByVal [file] As FileInfo) As Image
-        Return GetNewImageResized([file], Globals.k_ThumbSize, Brushes.White, New Pen(Globals.k_ColorFondoGris, 1), True)
+        Using penBorder As New Pen(Globals.k_ColorFondoGris, 1)
+            Return GetNewImageResized([file], Globals.k_ThumbSize, Brushes.White, penBorder, True)
+        End Using
     End Function
     Public Function GetThumbImage(ByVal strPath As String) As Image
-        Return GetNewImageResized(New FileInfo(strPath), Globals.k_ThumbSize, Brushes.White, New Pen(Globals.k_ColorFondoGris, 1), True)
+        Using penBorder As New Pen(Globals.k_ColorFondoGris, 1)
+            Return GetNewImageResized(New FileInfo(strPath), Globals.k_ThumbSize, Brushes.White, penBorder, True)
+        End Using
     End Function
 
     Public Function GetNewImageResized(ByVal strPath As String, ByVal szThumbSize As Size) As Image
-        Return GetNewImageResized(New FileInfo(strPath), szThumbSize, Brushes.White, New Pen(Globals.k_ColorFondoGris, 1), True)
+        Using penBorder As New Pen(Globals.k_ColorFondoGris, 1)
+            Return GetNewImageResized(New FileInfo(strPath), szThumbSize, Brushes.White, penBorder, True)
+        End Using
     End Function
 
     ''' <summary>
@@ -48,6 +54,7 @@ Module Images
         Dim newImgSize As Size = GetMaxImageSize(imgOriginal.Size, szThumbSize)
         Dim imgNewImage As Image = CType(imgOriginal.Clone, Image)
         If newImgSize <> imgOriginal.Size Then
+            imgNewImage.Dispose()
             If bGetThumb Then
                 ' GetThumbnailImage may use a thumbnail embedded in the file. Passing bGetThumb =
                 ' False draws the full image scaled instead.
@@ -67,6 +74,7 @@ Module Images
         End If
         Dim stream As New MemoryStream
         imgNewImage.Save(stream, System.Drawing.Imaging.ImageFormat.Png)
+        imgNewImage.Dispose()
         imgNewImage = Image.FromStream(stream)
         newBitmap = New Bitmap(szThumbSize.Width, szThumbSize.Height, PixelFormat.Format32bppArgb)
         imgGraph = Graphics.FromImage(newBitmap)
@@ -87,6 +95,7 @@ Module Images
         End If
         imgOriginal.Dispose()
         imgNewImage.Dispose()
+        imgGraph.Dispose()
         Return newBitmap
     End Function
 
@@ -117,14 +126,16 @@ Module Images
         If brBrush Is Nothing Then brBrush = Brushes.Black
         ' Each pass strips every "...", drops the last character and appends "...". Tahoma 11 px
         ' is used both to measure and to draw.
-        Do While gr.MeasureString(strText, New Font("Tahoma", 11, FontStyle.Regular, GraphicsUnit.Pixel)).Width > iMaxWidth
-            strText = Microsoft.VisualBasic.Strings.Replace(strText, "...", "")
-            ' In VB an empty string equals Nothing. If not even "..." fits, an empty string is
-            ' drawn.
-            If strText = Nothing Then Exit Do
-            strText = strText.Substring(0, strText.Length - 1) + "..."
-        Loop
-        gr.DrawString(strText, New Font("Tahoma", 11, FontStyle.Regular, GraphicsUnit.Pixel), brBrush, iLeft, iTop)
+        Using fntTahoma As New Font("Tahoma", 11, FontStyle.Regular, GraphicsUnit.Pixel)
+            Do While gr.MeasureString(strText, fntTahoma).Width > iMaxWidth
+                strText = Microsoft.VisualBasic.Strings.Replace(strText, "...", "")
+                ' In VB an empty string equals Nothing. If not even "..." fits, an empty string is
+                ' drawn.
+                If strText = Nothing Then Exit Do
+                strText = strText.Substring(0, strText.Length - 1) + "..."
+            Loop
+            gr.DrawString(strText, fntTahoma, brBrush, iLeft, iTop)
+        End Using
     End Sub
     Public Sub SaveImageAs(ByVal im As Image, ByVal strPathFile As String, Optional ByVal iQuality As Integer = 0)
         Dim enc As ImageCodecInfo = Nothing

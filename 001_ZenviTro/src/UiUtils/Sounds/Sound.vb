@@ -25,6 +25,7 @@ Public Class Sound
 		mciSendString("open """ & strFile & """ alias forlength", 0, 0, 0)
 		Back = Space(128)
 		mciSendString("status forlength length", Back, 128, 0)
+		mciSendString("close forlength", 0, 0, 0)
 		Return FormatTime(Back)
 	End Function
 
