@@ -112,6 +112,38 @@ Public Class ContactsTests
     End Sub
 
     <Fact>
+    Public Sub AnImportIsDroppedWhenTheBookCannotBeRead()
+        Dim strUrl As String = CStr(Global.TorsaNix.My.MySettings.Default("URL_SMS"))
+        Ui.Run(Sub()
+                   Dim frm As frmMain = OpenBook("cont6", "Ana")
+                   Dim strFile As String = HomeFile("import6.txt", "Berta" & vbTab & "600111333" & vbCrLf)
+                   Dim bClicked As Boolean = False
+                   Try
+                       Using log = Ui.AnswerDialogs(Function(f)
+                                                        If TypeOf f Is frmImportData AndAlso Not bClicked Then
+                                                            ' The file is read; then the gateway no longer answers, until the message box.
+                                                            bClicked = True
+                                                            f.BeginInvoke(New MethodInvoker(Sub()
+                                                                                                CType(f, frmImportData).txFile.Text = strFile
+                                                                                                Global.TorsaNix.My.MySettings.Default("URL_SMS") = "http://127.0.0.1:1/"
+                                                                                                CType(Ui.Field(f, "_buAccept"), Button).PerformClick()
+                                                                                            End Sub))
+                                                        ElseIf Not TypeOf f Is frmImportData Then
+                                                            Global.TorsaNix.My.MySettings.Default("URL_SMS") = strUrl
+                                                        End If
+                                                        Return DialogResult.None
+                                                    End Function)
+                           Ui.Raise(frm.buImportData, "Click")
+                           Assert.Single(log)
+                       End Using
+                   Finally
+                       Global.TorsaNix.My.MySettings.Default("URL_SMS") = strUrl
+                   End Try
+                   Assert.Equal({"Ana:600000001"}, Book("cont6"))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ImportFromTheExcelAndOutlookStandIns()
         Ui.Run(Sub()
                    Dim frm As frmMain = OpenBook("cont4")
@@ -130,6 +162,19 @@ Public Class ContactsTests
                        Assert.Equal(Global.ZenviTro.My.Resources.Messages.Ask_first_row_with_headers, log.Single)
                    End Using
                    Assert.Equal({"Berta:600111333", "Luis:600111444", "Eva:600111555"}, Book("cont4"))
+
+                   ' A sheet of one row, without titles, holds data too.
+                   Dim strRow As String = HomeFile("fila.xls", "Rita;600111666" & vbCrLf)
+                   Using log = Ui.AnswerDialogs(Function(f)
+                                                    If TypeOf f Is frmImportSelection Then CType(Ui.Field(f, "_buAccept"), Button).PerformClick() : Return DialogResult.None
+                                                    If TypeOf f Is frmDialog Then Return DialogResult.OK
+                                                    If f.GetType.Name = "DialogForm" Then Return Ui.AnswerFileDialog(f, strRow)
+                                                    Return DialogResult.No
+                                                End Function)
+                       Ui.Raise(frm.buLoadBookExcelAsistente, "Click")
+                       Assert.Equal(Global.ZenviTro.My.Resources.Messages.Ask_first_row_with_headers, log.Single)
+                   End Using
+                   Assert.Equal("Rita:600111666", Book("cont4").Last)
                End Sub)
     End Sub
 

@@ -36,6 +36,39 @@ Public Class FormsTests
     End Sub
 
     <Fact>
+    Public Sub TodayInTheCalendarsIsAChangeTheirHandlersCanRefuse()
+        Ui.Run(Sub()
+                   Dim frm As New Form
+                   Dim dtp As New MyDateTime
+                   Dim dtpLbl As New MyDateTimeLbl
+                   frm.Controls.AddRange({dtp, dtpLbl})
+                   frm.Show()
+                   Dim frmCalendar As MyDateTimeFrm = CType(Ui.Field(dtpLbl, "fDateForm"), MyDateTimeFrm)
+                   Dim iRaised As Integer = 0
+                   Dim bRefuse As Boolean = True
+                   AddHandler dtp.DateValueChanged, Sub(sender As Object, ByRef bCancel As Boolean)
+                                                        iRaised += 1
+                                                        bCancel = bRefuse
+                                                    End Sub
+                   AddHandler dtpLbl.DateValueChanged, Sub(sender As Object, ByRef bCancel As Boolean)
+                                                           iRaised += 1
+                                                           bCancel = bRefuse
+                                                       End Sub
+                   dtp.DateValue = Today.AddDays(3)
+                   frmCalendar.DateValue = Today.AddDays(3)
+                   Ui.Raise(dtp.lblToday, "Click")
+                   Ui.Raise(frmCalendar.lblToday, "Click")
+                   Assert.Equal(2, iRaised)
+                   Assert.Equal({Today.AddDays(3), Today.AddDays(3)}, {dtp.DateValue.Date, frmCalendar.DateValue.Date})
+                   bRefuse = False
+                   Ui.Raise(dtp.lblToday, "Click")
+                   Ui.Raise(frmCalendar.lblToday, "Click")
+                   Assert.Equal({Today, Today}, {dtp.DateValue.Date, frmCalendar.DateValue.Date})
+                   frm.Dispose()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ListViewDrawedSizesItsColumnsToTheContent()
         Ui.Run(Sub()
                    Dim frm As New Form
@@ -114,11 +147,12 @@ Public Class UtilsRulesTests
     End Sub
 
     <Theory>
-    <InlineData("a,b,c", 2, 4)>
-    <InlineData("a,b", 3, 2)>
-    <InlineData("abc", 1, 0)>
-    Public Sub LocateCharFindsTheNthMatch(ByVal strIn As String, ByVal iWhich As Integer, ByVal iExpected As Integer)
-        Assert.Equal(iExpected, Utils.LocateChar(strIn, ",", 0, iWhich))
+    <InlineData("a,b,c", 0, 2, 4)>
+    <InlineData("a,b", 0, 3, 2)>
+    <InlineData("abc", 0, 1, 0)>
+    <InlineData("a,b,c,d", 2, 2, 6)>
+    Public Sub LocateCharFindsTheNthMatch(ByVal strIn As String, ByVal iSince As Integer, ByVal iWhich As Integer, ByVal iExpected As Integer)
+        Assert.Equal(iExpected, Utils.LocateChar(strIn, ",", iSince, iWhich))
     End Sub
 
 End Class

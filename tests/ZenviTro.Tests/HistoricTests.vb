@@ -44,8 +44,13 @@ Public Class HistoricTests
                    frm.cbSortSMS.SelectedIndex = TorsaNix.Globals.eSortType.From
                    frm.rbSortSMSDescendent.Checked = True
                    frm.nupSMSHistorics.Value = 7
+                   Dim pnOld As Control = frm.slvHistoric.Controls(0)
                    Ui.Raise(frm.buLoadHistoric, "Click")
                    Assert.Equal({"Rem7", "Rem6", "Rem5", "Rem4", "Rem3", "Rem2", "Rem1"}, Listed(frm.slvHistoric, 3))
+                   ' The page before is let go; the scrollbar the seven bring leaves the items beside it.
+                   Assert.True(pnOld.IsDisposed)
+                   Assert.True(frm.slvHistoric.VerticalScroll.Visible)
+                   Assert.All(frm.slvHistoric.Controls.Cast(Of Control), Sub(pn) Assert.True(pn.Right <= frm.slvHistoric.DisplayRectangle.Width))
 
                    ' The wheel over an item's text scrolls the list by its delta, and not past the top.
                    For Each pair In {Tuple.Create(-60, -60), Tuple.Create(120, 0)}
@@ -69,6 +74,20 @@ Public Class HistoricTests
                    Ui.Raise(frm.buLoadHistoric, "Click")
                    Assert.Equal("SMS 1 a 3 de 3", frm.lblHistoric.Text)
                    Assert.Equal(New Object() {"False", 4}, {Utils.ReadOptionRegistry("hist2", "WorkInLocal"), Utils.ReadOptionRegistry("hist2", "SMSInHistorics")})
+
+                   ' Fetched again in local mode by date (after another order), descending is ascending reversed.
+                   frm.chkWorkInLocal.Checked = True
+                   Dim lOrders As New List(Of String())
+                   For Each bDescending As Boolean In {False, True}
+                       frm.cbSortSMS.SelectedIndex = TorsaNix.Globals.eSortType.From
+                       Ui.Raise(frm.buLoadHistoric, "Click")
+                       frm.cbSortSMS.SelectedIndex = TorsaNix.Globals.eSortType.DateTime
+                       frm.rbSortSMSDescendent.Checked = bDescending
+                       frm.rbSortSMSAscendent.Checked = Not bDescending
+                       Ui.Raise(frm.buLoadHistoric, "Click")
+                       lOrders.Add(Listed(frm.slvHistoric, 5))
+                   Next
+                   Assert.Equal(lOrders(0).Reverse, lOrders(1))
                End Sub)
     End Sub
 

@@ -118,6 +118,28 @@ Public Class MultimediaTests
     End Sub
 
     <Fact>
+    Public Sub AnImageGoneFromItsFolderRestoresFromMemoryAndOpensBlankAfterAMessage()
+        Ui.Run(Sub()
+                   Dim frm As frmMain = Ui.OpenMain("multimedia7")
+                   OpenFolder(frm)
+                   Assert.True(Ui.WaitFor(Function() frm.lvFilesImages.Items.Count = 2))
+                   frm.lvFilesImages.Items(Path.Combine(strDir, "foto.png")).Selected = True
+                   Ui.Raise(frm.lvFilesImages, "MouseDoubleClick")
+                   Dim frmImg As frmImage = Application.OpenForms.OfType(Of frmImage).Single
+                   File.Delete(Path.Combine(strDir, "foto.png"))
+                   Ui.Raise(frmImg.buRestore, "Click")
+                   Assert.Equal(New Size(200, 100), CType(Ui.Field(frmImg, "imShow"), Image).Size)
+                   Using log = Ui.AnswerDialogs()
+                       Ui.Raise(frm.lvFilesImages, "MouseDoubleClick")
+                       Assert.Single(log)
+                   End Using
+                   Assert.Equal(2, Application.OpenForms.OfType(Of frmImage).Count)
+                   Application.OpenForms.OfType(Of frmImage).ToList.ForEach(Sub(f) f.Close())
+                   Close(frm)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ASoundPlaysAndStopsThroughSound()
         Ui.Run(Sub()
                    Dim frm As frmMain = Ui.OpenMain("multimedia3")
