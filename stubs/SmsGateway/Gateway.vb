@@ -280,9 +280,9 @@ Public Class Gateway
         Return If(iLength <= 160, 1, CInt(Math.Ceiling(iLength / 153)))
     End Function
 
-    ''' <summary>Adds nMsgs and one page of the messages, newest first; scheduled ones answer date_send.</summary>
+    ''' <summary>Adds nMsgs and one page of the messages, oldest first (the date order the program keeps); scheduled ones answer date_send.</summary>
     Private Sub Messages(ByVal acc As Account, ByVal eMsgs As IEnumerable(Of Message), ByVal p As NameValueCollection, ByVal bDateSend As Boolean, ByVal lxOut As List(Of XElement))
-        Dim lMsgs As List(Of Message) = eMsgs.OrderByDescending(Function(m) m.iId).ToList()
+        Dim lMsgs As List(Of Message) = eMsgs.OrderBy(Function(m) m.iId).ToList()
         lxOut.Add(<nMsgs><%= lMsgs.Count %></nMsgs>)
         Dim xMsgs = <msgs/>
         For Each m As Message In Page(lMsgs, p, lxOut)

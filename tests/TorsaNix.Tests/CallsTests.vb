@@ -65,9 +65,9 @@ Public Class CallsTests
 
         Dim oFolder As New sms_getFolderContent
         oFolder.Execute(0, 10, 9)
-        Assert.Equal({"Oferta", "Hola Ana"}, oFolder.SMSs.Select(Function(s) s.Text))
-        Assert.Equal("Ana (600111222)", oFolder.SMSs(1).Destinatario.ToString)
-        Assert.Null(oFolder.SMSs(1).Status)
+        Assert.Equal({"Hola Ana", "Oferta"}, oFolder.SMSs.Select(Function(s) s.Text))
+        Assert.Equal("Ana (600111222)", oFolder.SMSs(0).Destinatario.ToString)
+        Assert.Null(oFolder.SMSs(0).Status)
         Dim oMassive As New sms_getMassiveSMS
         oMassive.Execute(0, 10, 9)
         Assert.Equal("600111223, 600111224", oMassive.SMSs.Single().Destinatario.ToString)

@@ -29,9 +29,9 @@ Public Class HistoricTests
                        Ui.Raise(pair.Item1, "Click")
                        Assert.Equal(pair.Item2, frm.lblHistoric.Text)
                    Next
-                   Assert.Equal({"cuatro", "dos", "tres"}, Listed(frm.slvHistoric, 5).OrderBy(Function(s) s))
+                   Assert.Equal({"cinco", "cuatro", "seis"}, Listed(frm.slvHistoric, 5).OrderBy(Function(s) s))
                    Ui.Raise(frm.buFirstHistoric, "Click")
-                   Assert.Equal({"cinco", "seis", "siete"}, Listed(frm.slvHistoric, 5).OrderBy(Function(s) s))
+                   Assert.Equal({"dos", "tres", "uno"}, Listed(frm.slvHistoric, 5).OrderBy(Function(s) s))
                    Assert.Equal({"Enviado", "Enviado", "Enviado"}, Listed(frm.slvHistoric, 2))
 
                    frm.cbFilterSMS.SelectedIndex = UtilsSMS.eTypeFilterSMS.Text
