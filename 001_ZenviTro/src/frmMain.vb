@@ -2,7 +2,7 @@ Imports TorsaNix
 Imports System.Globalization.CultureInfo
 Imports ZenviTro.UiUtils.Numbers
 Imports System.Threading
-Imports ZenviTro.UiUtils.Imaging
+Imports ZenviTro.UiUtils.Images
 Imports ZenviTro.UiUtils.Sounds
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
