@@ -10,7 +10,6 @@ Public Class UtilsSMS
     End Enum
 
     Public Shared Function GetSMSFilter(eType As eTypeFilterSMS, strValue As String) As FilterXML
-        Dim colSMS As New List(Of FilterXML)
         Dim strElementValue As String = Nothing 'Ruta del nodo en xml que se desea filtrar
         Select Case eType
             Case eTypeFilterSMS.From

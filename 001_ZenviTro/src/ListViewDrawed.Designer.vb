@@ -3,7 +3,7 @@ Partial Class ListViewDrawed : Inherits ListView
 
     Private components As System.ComponentModel.IContainer
 
-#Region " Windows MVC Code Generated "
+#Region " Windows Form Designer generated code "
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then

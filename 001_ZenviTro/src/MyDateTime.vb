@@ -320,10 +320,10 @@ Public Class MyDateTime
         ' gives 28 or 29 February.
         Dim d As Date = dSelected.AddDays(iAddDays).AddMonths(iAddMonths).AddYears(iAddYears)
 
-        Dim dInitialMonth As Date = Utils.LastDay(Utils.FirstDay(d))
+        Dim dLastDayOfMonth As Date = Utils.LastDay(Utils.FirstDay(d))
         Dim dFinal As Date = dSelected
-        If d.Date > dInitialMonth.Date Then
-            dFinal = dInitialMonth
+        If d.Date > dLastDayOfMonth.Date Then
+            dFinal = dLastDayOfMonth
         Else
             dFinal = d
         End If

@@ -9,7 +9,7 @@ Public Class MyDateTimeFrm
     ''' <summary>
     ''' Nothing as a Date is 1 January 0001, so by default no day is struck out.
     ''' </summary>
-    Private dMininum As Date = CDate(Nothing)
+    Private dMinimum As Date = CDate(Nothing)
     Private strCulture As String = Nothing
     Private cBackSelectedDay As Color = Color.LightGray
     Private cForeSelectedDay As Color = Color.Black
@@ -177,21 +177,21 @@ Public Class MyDateTimeFrm
 
     Public Property MinDateValue() As Date
         Get
-            Return dMininum
+            Return dMinimum
         End Get
         Set(ByVal Value As Date)
             ' The grid is redrawn only when the date part changes. dSelected is not re-clamped
             ' here.
-            If dMininum.Date <> Value.Date Then
-                dMininum = Value
+            If dMinimum.Date <> Value.Date Then
+                dMinimum = Value
                 LoadDate()
             Else
-                dMininum = Value
+                dMinimum = Value
             End If
             ' If the current year is below the new minimum year, NumericUpDown raises its Value to
             ' the minimum. That fires nudYear_ValueChanged, which moves the selected date forward
             ' by the year difference.
-            nudYear.Minimum = dMininum.Year
+            nudYear.Minimum = dMinimum.Year
         End Set
     End Property
 
@@ -249,7 +249,7 @@ Public Class MyDateTimeFrm
         ' Index 0 of GalicianMonths is not offered. A month is listed only if its last day is not
         ' before the minimum date.
         For i As Integer = 1 To Utils.GalicianMonths.Length - 1
-            If dMininum.Date <= Utils.LastDay(New Date(CInt(nudYear.Value), i, 1)).Date Then
+            If dMinimum.Date <= Utils.LastDay(New Date(CInt(nudYear.Value), i, 1)).Date Then
                 mi = New System.Windows.Forms.MenuItem(Utils.GalicianMonths(i), New System.EventHandler(AddressOf cmMonth_Click))
                 mi.Name = "cm" & Utils.GalicianMonths(i) & "_" & CStr(i)
                 mi.Tag = i
@@ -301,15 +301,15 @@ Public Class MyDateTimeFrm
         nudYear.Visible = False
         ' LoadDate strikes out days before the minimum, and those days cannot be picked.
         If DirectCast(sender, Label).Font.Strikeout = True Then Return
-        Dim date01 As Date = sender.tag
+        Dim dClicked As Date = sender.tag
         Dim bStopDate As Boolean = False
-        If date01.Date <> dSelected.Date Then 'AI CAMBIOS
+        If dClicked.Date <> dSelected.Date Then 'AI CAMBIOS
             RaiseEvent DateValueChanged(Me, bStopDate)
         End If
         If bStopDate = True Then Return
         ' dSelected is set before SetValidDate, so that call sees no change and does not raise
         ' DateValueChanged a second time.
-        dSelected = date01
+        dSelected = dClicked
 
         Dim ctrl As Control
         For Each ctrl In pnDays.Controls
@@ -335,21 +335,21 @@ Public Class MyDateTimeFrm
 
     Private Sub SetValidDate(Optional ByVal iAddDays As Integer = 0, Optional ByVal iAddMonths As Integer = 0, Optional ByVal iAddYears As Integer = 0)
         Dim dTemporal As Date
-        Dim dTemporal2 As Date
-        Dim dTemporal3 As Date
+        Dim dLastDayOfMonth As Date
+        Dim dTarget As Date
         dTemporal = dSelected.AddDays(iAddDays)
-        dTemporal3 = dTemporal.AddMonths(iAddMonths).AddYears(iAddYears)
-        dTemporal2 = Utils.LastDay(Utils.FirstDay(dTemporal3))
+        dTarget = dTemporal.AddMonths(iAddMonths).AddYears(iAddYears)
+        dLastDayOfMonth = Utils.LastDay(Utils.FirstDay(dTarget))
         ' Keeps the day inside the target month. For example, 31 January plus one month ends on
         ' the last day of February.
-        If dTemporal3.Date > dTemporal2.Date Then
-            dTemporal = dTemporal2
+        If dTarget.Date > dLastDayOfMonth.Date Then
+            dTemporal = dLastDayOfMonth
         Else
-            dTemporal = dTemporal3
+            dTemporal = dTarget
         End If
 
         ' A result before the minimum is clamped to the minimum.
-        dTemporal = IIf(dMininum.Date > dTemporal.Date, dMininum, dTemporal)
+        dTemporal = IIf(dMinimum.Date > dTemporal.Date, dMinimum, dTemporal)
 
         Dim bStopDate As Boolean = False
         If dTemporal.Date <> dSelected.Date Then 'AI CAMBIOS
@@ -386,11 +386,11 @@ Public Class MyDateTimeFrm
         Dim iWeeks As Integer = CInt(((iMonthDays - (8 - iDayStart + iDayEnd)) / 7) + 2)
         ' The grid starts on the Monday on or before day 1. For a month starting on a Wednesday
         ' (3) that is day 1 - 2.
-        Dim MyDate As Date = Utils.FirstDay(dSelected).AddDays(1 - iDayStart)
+        Dim dCell As Date = Utils.FirstDay(dSelected).AddDays(1 - iDayStart)
         ' A 4-row month, or a 5-row month starting on a Monday, would leave the first row empty of
         ' earlier days. The grid is shifted back one week so the 42 labels show a leading week
         ' from the previous month.
-        If iWeeks = 4 Or (iDayStart = 1 And iWeeks = 5) Then MyDate = Utils.FirstDay(dSelected).AddDays(-7)
+        If iWeeks = 4 Or (iDayStart = 1 And iWeeks = 5) Then dCell = Utils.FirstDay(dSelected).AddDays(-7)
         For iDia As Integer = 1 To 42
             Dim lbl As Control
             Try
@@ -398,14 +398,14 @@ Public Class MyDateTimeFrm
                 ' one in the designer stops the loop at that cell.
                 lbl = pnDays.Controls.Item("lblDay" & Space(2 - Len(iDia.ToString)).Replace(" ", "0") & iDia)
                 If lbl IsNot Nothing Then
-                    lbl.Text = MyDate.Day
-                    lbl.Font = New Font(lbl.Font, IIf(dMininum.Date <= MyDate.Date, FontStyle.Regular, FontStyle.Strikeout))
+                    lbl.Text = dCell.Day
+                    lbl.Font = New Font(lbl.Font, IIf(dMinimum.Date <= dCell.Date, FontStyle.Regular, FontStyle.Strikeout))
                     ' The Tag holds the cell's date. The click handler and ForeColorDays read it
                     ' back.
-                    lbl.Tag = MyDate.Date
-                    If MyDate.Date >= Utils.FirstDay(dSelected).Date Then
-                        If MyDate.Date <= Utils.LastDay(dSelected).Date Then
-                            If MyDate.DayOfWeek > 0 Or Not bPaintSundayDays Then
+                    lbl.Tag = dCell.Date
+                    If dCell.Date >= Utils.FirstDay(dSelected).Date Then
+                        If dCell.Date <= Utils.LastDay(dSelected).Date Then
+                            If dCell.DayOfWeek > 0 Or Not bPaintSundayDays Then
                                 lbl.ForeColor = ForeColorDays
                             Else
                                 lbl.ForeColor = Color.Red
@@ -413,21 +413,21 @@ Public Class MyDateTimeFrm
                         Else
                             ' Days outside the shown month are greyed, and their Sundays get a
                             ' light red.
-                            If MyDate.DayOfWeek > 0 Or Not bPaintSundayDays Then
+                            If dCell.DayOfWeek > 0 Or Not bPaintSundayDays Then
                                 lbl.ForeColor = Color.DarkGray
                             Else
                                 lbl.ForeColor = Color.FromArgb(255, 150, 150)
                             End If
                         End If
                     Else
-                        If MyDate.DayOfWeek > 0 Or Not bPaintSundayDays Then
+                        If dCell.DayOfWeek > 0 Or Not bPaintSundayDays Then
                             lbl.ForeColor = Color.DarkGray
                         Else
                             lbl.ForeColor = Color.FromArgb(255, 150, 150)
                         End If
                     End If
 
-                    If MyDate.Date = dSelected.Date Then
+                    If dCell.Date = dSelected.Date Then
                         lbl.BackColor = BackColorSelectedDay
                         lbl.ForeColor = ForeColorSelectedDay
                     Else
@@ -442,7 +442,7 @@ Public Class MyDateTimeFrm
                 Exit For
             End Try
 
-            MyDate = MyDate.AddDays(1)
+            dCell = dCell.AddDays(1)
         Next
     End Sub
 
@@ -451,7 +451,7 @@ Public Class MyDateTimeFrm
     Private Sub lblToday_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblToday.Click
         nudYear.Visible = False
         ' Today is ignored when it falls before the minimum date.
-        If Now.Date.Date < dMininum.Date Then Return
+        If Now.Date.Date < dMinimum.Date Then Return
         Dim bStopDate As Boolean = False
         If Now.Date <> dSelected.Date Then RaiseEvent DateValueChanged(Me, bStopDate)
         If bStopDate = True Then Return

@@ -78,8 +78,8 @@ Public Class SpecialItemElement
     Private strText As String = Nothing
     Private fFont As Font = Nothing
     Private cBackColor As Color = Color.Transparent
-    Private bBorder As BorderStyle = BorderStyle.None
-    Private fForeColor As Color = Color.Black
+    Private bsBorder As BorderStyle = BorderStyle.None
+    Private cForeColor As Color = Color.Black
     Private haAlignText As HorizontalAlignment = HorizontalAlignment.Left
     Private haAlignColumn As HorizontalAlignment = HorizontalAlignment.Left
     Private iColumn As Integer = -1
@@ -211,19 +211,19 @@ Public Class SpecialItemElement
 
     Public Property Border() As BorderStyle
         Get
-            Return bBorder
+            Return bsBorder
         End Get
         Set(ByVal value As BorderStyle)
-            bBorder = value
+            bsBorder = value
         End Set
     End Property
 
     Public Property ForeColor() As Color
         Get
-            Return fForeColor
+            Return cForeColor
         End Get
         Set(ByVal value As Color)
-            fForeColor = value
+            cForeColor = value
         End Set
     End Property
 
@@ -251,7 +251,7 @@ Public Class SpecialItemElement
             ' margins are not checked. Color equality also compares names, so Color.FromArgb(0, 0,
             ' 0) counts as differing from Color.Black. MultiLine defaults to True, so only False
             ' marks the element as customized.
-            Return fFont IsNot Nothing Or cBackColor <> Color.Transparent Or bBorder <> BorderStyle.None Or fForeColor <> Color.Black _
+            Return fFont IsNot Nothing Or cBackColor <> Color.Transparent Or bsBorder <> BorderStyle.None Or cForeColor <> Color.Black _
         Or haAlignText <> HorizontalAlignment.Left Or haAlignColumn <> HorizontalAlignment.Left Or bMaxWidth Or bMultiLine = False
         End Get
     End Property

@@ -233,9 +233,9 @@ Public Class SpecialListView
         ' Cambiar el anclaje.
         ' Solo se anclará en la derecha si la etiqueta es de derechas.
         If sit.ItemAlignment <> HorizontalAlignment.Right Then
-            lbl.Anchor = CType(AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right, AnchorStyles)
+            lbl.Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right
         Else
-            lbl.Anchor = CType(AnchorStyles.Top Or AnchorStyles.Right, AnchorStyles)
+            lbl.Anchor = AnchorStyles.Top Or AnchorStyles.Right
 
             ' This point is 4 px left of where GetLeft placed the label, which falls inside the
             ' control it would have followed. MoveIsOver uses it to find that control once the
@@ -249,7 +249,6 @@ Public Class SpecialListView
 
         End If
 
-        Dim actWidth As Integer = lbl.Width
         ' A label that reaches the panel's right margin, or that asks for MaxWidth, is fixed to
         ' the remaining width. Ellipsis applies only when the width was not requested.
         If lbl.Width >= pnItem.Width - lbl.Left - 3 Or sit.MaxWidth Then
@@ -307,7 +306,6 @@ Public Class SpecialListView
             ctrl.Left = iNewLeft - ctrl.Width - 3
             MoveIsOver(pnParent, iLeft - 4, ctrl.Left, ctrl.Top, CType(ctrl, Label))
         Else
-            Dim ilastHeight As Integer = ctrl.Height
             ctrl.AutoSize = False
             ctrl.Width = iNewLeft - ctrl.Left - 3
             CType(ctrl, Label).AutoEllipsis = True
@@ -321,8 +319,6 @@ Public Class SpecialListView
 
         ' Creamos el Item de la imagen...
         Dim pb As New PictureBox
-
-        pb = New PictureBox
         pb.Image = it.Image
         ' A Size compared with Nothing tests for Size.Empty. In that case the box takes the
         ' image's own size.
@@ -447,7 +443,7 @@ Public Class SpecialListView
         ' -- Calcular figuras según su anchura... --
         If Me.VerticalScroll.Visible Then
             ' The scrollbar's width is left free, plus a 2 px margin.
-            Me.iMaxWidth = Me.Width - UiUtils.Form.Form.GetDimensionsElement(UiUtils.Form.Form.eSystemMetricsOf.SM_CYVSCROL) - 2
+            Me.iMaxWidth = Me.Width - UiUtils.Form.Form.GetDimensionsElement(UiUtils.Form.Form.eSystemMetricsOf.SM_CYVSCROLL) - 2
         Else
             Me.iMaxWidth = Me.Width - 2
         End If

@@ -346,7 +346,7 @@ Public Class frmImage
             ' The directory part is taken without a trailing separator. It is compared exactly
             ' with the first entry from frmMain.GetCurrentPath, and the main list is refreshed
             ' only when they match.
-            If IO.Path.GetDirectoryName(sfdImage.FileName) = CStr(frmMain.GetCurrentPath(0)) Then
+            If IO.Path.GetDirectoryName(sfdImage.FileName) = frmMain.GetCurrentPath(0) Then
                 frmMain.ShowImageFiles()
             End If
         Catch ex As Exception
@@ -496,11 +496,11 @@ Public Class frmImage
         pbImage.SuspendLayout()
 
         'Crea la imagen en el tamaño final
-        Dim im2 As New Bitmap(szSize.Width, szSize.Height, Imaging.PixelFormat.Format32bppArgb)
-        Dim g As Graphics = Graphics.FromImage(im2)
+        Dim imZoomed As New Bitmap(szSize.Width, szSize.Height, Imaging.PixelFormat.Format32bppArgb)
+        Dim g As Graphics = Graphics.FromImage(imZoomed)
         g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
         g.DrawImage(imShow, 0, 0, szSize.Width, szSize.Height)
-        pbImage.Image = im2
+        pbImage.Image = imZoomed
         If imForPaint IsNot Nothing Then imForPaint.Dispose()
         'MOVE PICTURE BOX to ZERO if the image is bigger than the panel. Centering is done in pbImage.SizeChanged.
         If szSize.Width > pnImage.Width AndAlso pbImage.Width < pnImage.Width Then
@@ -554,7 +554,7 @@ Public Class frmImage
                 Me.MaximizeForm()
             End If
             ' After any resize, the panel interior becomes the target display size.
-            Return New Point(pnImage.Width - 2, pnImage.Height - 2)
+            Return New Size(pnImage.Width - 2, pnImage.Height - 2)
         End If
     End Function
 

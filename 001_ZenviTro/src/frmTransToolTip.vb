@@ -4,7 +4,7 @@ Imports System.Drawing.Drawing2D
 
 Public Class frmTransToolTip
 
-    Private arr As Collections.Hashtable = New Collections.Hashtable
+    Private htToolTipTexts As Collections.Hashtable = New Collections.Hashtable
     Private ctrlLast As Control 'controle que foi selecionado por último
     Private iMaxWidth As Integer = 0 'tamanho máximo da ToolTips
     Private brBackBrush As Brush = Nothing  'cor do Background
@@ -125,10 +125,10 @@ Public Class frmTransToolTip
         Try
             ' Hashtable.Add throws on a key that is already present. The catch then replaces the
             ' text. Handlers are attached on every call, repeats included.
-            arr.Add(sender, str)
+            htToolTipTexts.Add(sender, str)
         Catch ex As Exception
-            If arr.Contains(sender) Then
-                arr.Item(sender) = str
+            If htToolTipTexts.Contains(sender) Then
+                htToolTipTexts.Item(sender) = str
             End If
         End Try
         AddHandler sender.MouseEnter, AddressOf ShowMe
@@ -211,7 +211,7 @@ Public Class frmTransToolTip
         If strTipShow = Nothing Then
             ' Resource text wins, and text from setToolTip(Control, String) is the fallback. With
             ' neither, nothing is drawn or resized.
-            strTipShow = CStr(arr.Item(ctrlLast))
+            strTipShow = CStr(htToolTipTexts.Item(ctrlLast))
             If strTipShow = Nothing Then Exit Sub
         End If
 

@@ -41,7 +41,7 @@ Module Form
         ''' <summary>
         ''' Height of a vertical scroll bar, in pixels
         ''' </summary>
-        SM_CYVSCROL = 20
+        SM_CYVSCROLL = 20
 
         ''' <summary>
         ''' Width of a horizontal scroll bar, in pixels 
@@ -86,7 +86,7 @@ Module Form
         ''' <summary>
         ''' Height of the thumb in a vertical scroll bar
         ''' </summary>
-        SM_CYHTHUMB = 9
+        SM_CYVTHUMB = 9
 
         ''' <summary>
         ''' Default width of an icon, in pixels 
@@ -307,11 +307,11 @@ Module Form
     Function GetNumberItemsVisible(ByVal lv As ListViewDrawed) As Integer
         ' A blank row is inserted briefly to measure the row height and the first row's top. This
         ' works even on an empty list.
-        Dim i As ListViewItem = lv.Items.Insert(0, "")
+        Dim lviBlank As ListViewItem = lv.Items.Insert(0, "")
         ' Example: height 200, top 25, metric 17, row 17 gives (200-25-17-4)/17 = 9.06, which
         ' truncates to 9.
-        GetNumberItemsVisible = CInt(Fix((lv.Height - i.Bounds.Top - GetDimensionsElement(Form.eSystemMetricsOf.SM_CXHSCROLL) - 4) / i.Bounds.Height))
-        lv.Items.Remove(i)
+        GetNumberItemsVisible = CInt(Fix((lv.Height - lviBlank.Bounds.Top - GetDimensionsElement(Form.eSystemMetricsOf.SM_CXHSCROLL) - 4) / lviBlank.Bounds.Height))
+        lv.Items.Remove(lviBlank)
     End Function
 
     ''' <summary>

@@ -63,11 +63,11 @@ Module Images
                 Dim bmpAux As New Bitmap(newImgSize.Width, newImgSize.Height, PixelFormat.Format32bppArgb)
                 Dim gAux As Graphics = Graphics.FromImage(bmpAux)
                 gAux.DrawImage(imgOriginal, 0, 0, newImgSize.Width, newImgSize.Height)
-                Dim strAux As New MemoryStream
-                bmpAux.Save(strAux, System.Drawing.Imaging.ImageFormat.Png)
+                Dim msAux As New MemoryStream
+                bmpAux.Save(msAux, System.Drawing.Imaging.ImageFormat.Png)
                 ' Reloading from PNG gives an image that does not depend on bmpAux, which is
                 ' disposed next.
-                imgNewImage = Image.FromStream(strAux)
+                imgNewImage = Image.FromStream(msAux)
                 bmpAux.Dispose()
                 gAux.Dispose()
             End If
@@ -111,14 +111,14 @@ Module Images
         ' First value: the width when scaled to max height. Second value: the height when scaled
         ' to max width. A zero original size here ends in an OverflowException from the Decimal
         ' conversion.
-        Dim lAltoDestinoPreRedondeo As Decimal = (szOriginal.Width * szMax.Height) / szOriginal.Height
-        Dim lAnchoDestinoPreRedondeo As Decimal = (szOriginal.Height * szMax.Width) / szOriginal.Width
-        If szMax.Height >= szMax.Width AndAlso lAltoDestinoPreRedondeo < szMax.Width Then
-            Return New Size(Convert.ToInt32(lAltoDestinoPreRedondeo), szMax.Height)
-        ElseIf szMax.Height <= szMax.Width AndAlso lAnchoDestinoPreRedondeo > szMax.Height Then
-            Return New Size(Convert.ToInt32(lAltoDestinoPreRedondeo), szMax.Height)
+        Dim decAnchoDestinoPreRedondeo As Decimal = (szOriginal.Width * szMax.Height) / szOriginal.Height
+        Dim decAltoDestinoPreRedondeo As Decimal = (szOriginal.Height * szMax.Width) / szOriginal.Width
+        If szMax.Height >= szMax.Width AndAlso decAnchoDestinoPreRedondeo < szMax.Width Then
+            Return New Size(Convert.ToInt32(decAnchoDestinoPreRedondeo), szMax.Height)
+        ElseIf szMax.Height <= szMax.Width AndAlso decAltoDestinoPreRedondeo > szMax.Height Then
+            Return New Size(Convert.ToInt32(decAnchoDestinoPreRedondeo), szMax.Height)
         End If
-        Return New Size(szMax.Width, Convert.ToInt32(lAnchoDestinoPreRedondeo))
+        Return New Size(szMax.Width, Convert.ToInt32(decAltoDestinoPreRedondeo))
     End Function
 
     Public Sub DrawString(ByVal gr As Graphics, ByVal strText As String, ByVal iTop As Integer, ByVal iMaxWidth As Integer, Optional ByVal iLeft As Integer = 10, Optional ByVal brBrush As Brush = Nothing)
@@ -142,7 +142,7 @@ Module Images
         For Each e As ImageCodecInfo In ImageCodecInfo.GetImageEncoders
             ' The extension is matched against each encoder's extension list, and the last match
             ' wins. A path without "." throws from Substring.
-            If e.FilenameExtension.ToString.Contains(strPathFile.Substring(strPathFile.LastIndexOf(".")).ToUpper) Then 'jpg, jpeg, etc..
+            If e.FilenameExtension.Contains(strPathFile.Substring(strPathFile.LastIndexOf(".")).ToUpper) Then 'jpg, jpeg, etc..
                 enc = e
             End If
         Next
