@@ -26,7 +26,7 @@ Friend Class Parametro
         End Get
         Set(value As Object)
             If value <> Nothing AndAlso value.GetType() Is GetType(String) Then
-                oValue = CType(value, String)
+                oValue = value
             Else
                 oValue = value
             End If

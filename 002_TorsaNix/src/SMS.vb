@@ -5,7 +5,7 @@
 Public Class SMS
     Implements IComparable
 
-    Private addDestinatario As ColOfAddress
+    Private caDestinatario As ColOfAddress
     Private iId As Integer
     Private strDateTime As String
     Private dDateTime As Date
@@ -25,15 +25,15 @@ Public Class SMS
 
 
     Public Sub New()
-        addDestinatario = New ColOfAddress()
+        caDestinatario = New ColOfAddress()
     End Sub
 
     Public Property Destinatario As ColOfAddress
         Get
-            Return addDestinatario
+            Return caDestinatario
         End Get
         Set(value As ColOfAddress)
-            addDestinatario = value
+            caDestinatario = value
         End Set
     End Property
 
@@ -173,7 +173,7 @@ Public Class SMS
                     Select Case eSortBy
                         Case Globals.eSortType.Destinatario
                             ' Recipients are compared through the text of ColOfAddress.ToString.
-                            iRetorno = String.Compare(addDestinatario.ToString, obj.Destinatario.ToString)
+                            iRetorno = String.Compare(caDestinatario.ToString, obj.Destinatario.ToString)
                         Case Globals.eSortType.From
                             iRetorno = String.Compare(strFrom, obj.From)
                         Case Globals.eSortType.Text

@@ -156,20 +156,20 @@ Public Module Utils
    End Function
 
    ''' <summary>
-   ''' Converts the file that supply us for upload into a MIME codification.
+   ''' Converts the file that supply us for upload into Base64.
    ''' </summary>
    ''' <param name="strPathFile">
    ''' A String that represents the total path of the file to convert.
    ''' </param>
    ''' <returns>
-   ''' A String that contains the MIME code for the file.
+   ''' A String that contains the file in Base64.
    ''' </returns>
    Friend Function GetEncodedFile(ByVal strPathFile As String) As String
        Using srFile As System.IO.StreamReader = System.IO.File.OpenText(strPathFile)
            System.Console.Write(srFile)
        End Using
-       Dim byImg() As Byte = System.IO.File.ReadAllBytes(strPathFile)
-       Return Convert.ToBase64String(byImg)
+       Dim byFile() As Byte = System.IO.File.ReadAllBytes(strPathFile)
+       Return Convert.ToBase64String(byFile)
    End Function
 
    ''' <summary>
@@ -251,15 +251,14 @@ Public Module Utils
    End Function
    Public Function CountCharacters(ByVal value As String, ByVal ch As Char) As Integer
        Dim num As Integer = 0
-       Dim strArray As String = value
        Dim i As Integer = 0
-       Dim length As Integer = strArray.Length
-       Do While (i < length)
-           Dim c As Char = strArray.Chars(i)
-           If (c = ch) Then
-               num = (num + 1)
+       Dim length As Integer = value.Length
+       Do While i < length
+           Dim c As Char = value.Chars(i)
+           If c = ch Then
+               num += 1
            End If
-           i = (i + 1)
+           i += 1
        Loop
        Return num
    End Function

@@ -123,23 +123,21 @@ Public Class sms_CommonAttributes
     ''' text, so text that is not a number or Boolean throws.
     ''' </summary>
     Friend Sub GetCommonValues(values As XPathNavigator)
-        Dim nvgCurrent As XPathNavigator = values
         ' When the node is missing, SmsCredit keeps its value from an earlier call.
-        If nvgCurrent.SelectSingleNode("smsCredit") IsNot Nothing Then
-            SmsCredit = nvgCurrent.SelectSingleNode("smsCredit").Value
+        If values.SelectSingleNode("smsCredit") IsNot Nothing Then
+            SmsCredit = values.SelectSingleNode("smsCredit").Value
         End If
-        Command = nvgCurrent.SelectSingleNode("Command").Value
-        Code = nvgCurrent.SelectSingleNode("Code").Value
-        CodeText = nvgCurrent.SelectSingleNode("CodeText").Value
-        ErrCount = nvgCurrent.SelectSingleNode("ErrCount").Value
-        If nvgCurrent.SelectSingleNode("errors") IsNot Nothing Then
-            Errx = nvgCurrent.SelectSingleNode("errors").Value
+        Command = values.SelectSingleNode("Command").Value
+        Code = values.SelectSingleNode("Code").Value
+        CodeText = values.SelectSingleNode("CodeText").Value
+        ErrCount = values.SelectSingleNode("ErrCount").Value
+        If values.SelectSingleNode("errors") IsNot Nothing Then
+            Errx = values.SelectSingleNode("errors").Value
         Else
             ' Cleared so an error from an earlier call on this object is not reported again.
             Errx = Nothing
         End If
-        Done = nvgCurrent.SelectSingleNode("Done").Value
-        nvgCurrent = Nothing
+        Done = values.SelectSingleNode("Done").Value
     End Sub
 
     Friend params As List(Of Parametro)

@@ -164,16 +164,16 @@ Public Class sms_Login
         Version = strVersionValue
 
         ' A local list is built here, so this call does not go through InitializeExecute.
-        Dim [params] As New List(Of Parametro)
-        [params].Add(New Parametro("cuenta", strCuentaValue))
-        [params].Add(New Parametro("password", strPasswordValue))
-        [params].Add(New Parametro("version", strVersion))
+        Dim params As New List(Of Parametro)
+        params.Add(New Parametro("cuenta", strCuentaValue))
+        params.Add(New Parametro("password", strPasswordValue))
+        params.Add(New Parametro("version", strVersion))
         ' "s" asks for the extendida block that is read below.
-        [params].Add(New Parametro("extendida", "s"))
+        params.Add(New Parametro("extendida", "s"))
 
         Dim oNav As XPath.XPathNavigator = Nothing
         Try
-            oNav = Utils.GetXMLNavigator("sms_Login", [params])
+            oNav = Utils.GetXMLNavigator("sms_Login", params)
         Catch ex As Exception
             Throw New System.Exception(My.Translates.Messages.Validation_not_all_right_with_error & vbCrLf & ex.Message)
         Finally
@@ -197,7 +197,6 @@ Public Class sms_Login
         UpdateToString = oNav.SelectSingleNode("version/update").Value
         Notes_encoding = oNav.SelectSingleNode("version/notes_encoding").Value
         Url = oNav.SelectSingleNode("version/url").Value
-        DefaultFrom = oNav.SelectSingleNode("defaultFrom").Value
         ' A missing or non-numeric extendida value throws Validation_not_all_right_with_error.
         ' The credentials are still stored by the Finally.
         Try
@@ -215,9 +214,6 @@ Public Class sms_Login
             g_strLogin = strCuentaValue
             g_strPassword = strPasswordValue
         End Try
-
-        g_strLogin = strCuentaValue
-        g_strPassword = strPasswordValue
 
     End Sub
 

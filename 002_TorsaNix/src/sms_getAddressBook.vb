@@ -161,12 +161,12 @@ Public Class sms_getAddressBook
 
             Dim iterAddr As XPathNodeIterator = navXMLNavig.Select("addresses/address")
             While iterAddr.MoveNext()
-                Dim com As New Address()
-                com.Id = iterAddr.Current.SelectSingleNode("id").Value
-                com.Name = iterAddr.Current.SelectSingleNode("name").Value
-                com.Number = iterAddr.Current.SelectSingleNode("number").Value
+                Dim oAddress As New Address()
+                oAddress.Id = iterAddr.Current.SelectSingleNode("id").Value
+                oAddress.Name = iterAddr.Current.SelectSingleNode("name").Value
+                oAddress.Number = iterAddr.Current.SelectSingleNode("number").Value
 
-                oAddresses.Add(com)
+                oAddresses.Add(oAddress)
 
                 ' Stops at ToEnd + 1 entries, or at nAddresses when ToEnd is past the end. For
                 ' example, ToEnd 9 out of 25 stops at 10.

@@ -153,7 +153,7 @@ Public Class sms_getFolderContent
             nMsgs = navXMLNavig.SelectSingleNode("nMsgs").Value
             Dim iterMesg As XPathNodeIterator = navXMLNavig.Select("msgs/msg")
             Dim msg As SMS
-            Dim nvgNavigator As XPathNodeIterator
+            Dim iterRcpt As XPathNodeIterator
 
             oSMSs = New List(Of SMS)
             While iterMesg.MoveNext()
@@ -163,9 +163,9 @@ Public Class sms_getFolderContent
 
                 ' Each rcpt becomes one recipient of the same SMS, so a message sent to several
                 ' numbers is a single entry.
-                nvgNavigator = iterMesg.Current.Select("rcpt")
-                While nvgNavigator.MoveNext()
-                    msg.Destinatario.Add(New Address(nvgNavigator.Current.SelectSingleNode("name").Value, nvgNavigator.Current.SelectSingleNode("number").Value))
+                iterRcpt = iterMesg.Current.Select("rcpt")
+                While iterRcpt.MoveNext()
+                    msg.Destinatario.Add(New Address(iterRcpt.Current.SelectSingleNode("name").Value, iterRcpt.Current.SelectSingleNode("number").Value))
                 End While
 
                 msg.Id = iterMesg.Current.SelectSingleNode("id").Value

@@ -98,15 +98,15 @@ Public Class sms_getMassiveSMS
         Show = iShowValue
         Start = iStartValue
         ToEnd = iEndValue
-        [params].Add(New Parametro("show", iShow))
-        [params].Add(New Parametro("start", iStart))
-        [params].Add(New Parametro("end", iEnd))
+        params.Add(New Parametro("show", iShow))
+        params.Add(New Parametro("start", iStart))
+        params.Add(New Parametro("end", iEnd))
         Dim oNav As XPath.XPathNavigator = Nothing
         Dim oNavgs As XPath.XPathNodeIterator
         Try
             ' A transport or parse failure is rethrown with the translated prefix, followed by
             ' the original message on a new line.
-            oNav = Utils.GetXMLNavigator("sms_getMassiveSMS", [params])
+            oNav = Utils.GetXMLNavigator("sms_getMassiveSMS", params)
         Catch ex As Exception
             Throw New System.Exception(My.Translates.Messages.Not_massive_SMS_with_error & vbCrLf & ex.Message)
         End Try

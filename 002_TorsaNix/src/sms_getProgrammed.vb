@@ -122,14 +122,14 @@ Public Class sms_getProgrammed
         ToEnd = iEndValue
         State = strStateValue
 
-        [params].Add(New Parametro("show", iShow))
-        [params].Add(New Parametro("start", iStart))
-        [params].Add(New Parametro("end", iEnd))
-        [params].Add(New Parametro("state", strState))
+        params.Add(New Parametro("show", iShow))
+        params.Add(New Parametro("start", iStart))
+        params.Add(New Parametro("end", iEnd))
+        params.Add(New Parametro("state", strState))
 
         Dim oNav As XPath.XPathNavigator = Nothing
         Try
-            oNav = Utils.GetXMLNavigator("sms_getProgrammed", [params])
+            oNav = Utils.GetXMLNavigator("sms_getProgrammed", params)
         Catch ex As Exception
             Throw New System.Exception(My.Translates.Messages.Not_folder_content_loaded_with_errors & vbCrLf & ex.Message)
         End Try
@@ -148,10 +148,10 @@ Public Class sms_getProgrammed
             oSMSs = New List(Of SMS)
             While Msgs.MoveNext
                 Dim oSMS As New SMS
-                Dim oNavigator = Msgs.Current.Select("rcpt")
-                While oNavigator.MoveNext
-                    oSMS.Destinatario.Add(New Address(oNavigator.Current.SelectSingleNode("name").Value, _
-                                                   oNavigator.Current.SelectSingleNode("number").Value))
+                Dim iterRcpt = Msgs.Current.Select("rcpt")
+                While iterRcpt.MoveNext
+                    oSMS.Destinatario.Add(New Address(iterRcpt.Current.SelectSingleNode("name").Value, _
+                                                   iterRcpt.Current.SelectSingleNode("number").Value))
                 End While
                 oSMS.Id = Msgs.Current.SelectSingleNode("id").Value
                 oSMS.DateTimeSend = Msgs.Current.SelectSingleNode("date").Value
@@ -196,11 +196,11 @@ Public Class sms_getProgrammed
 
         ' Overwrites any State set earlier by Execute.
         State = k_strState
-        [params].Add(New Parametro("state", State))
+        params.Add(New Parametro("state", State))
 
         Dim oNav As XPath.XPathNavigator = Nothing
         Try
-            oNav = Utils.GetXMLNavigator("sms_getFolderContent", [params])
+            oNav = Utils.GetXMLNavigator("sms_getFolderContent", params)
         Catch ex As Exception
             Throw New System.Exception(My.Translates.Messages.Not_address_book_loaded_with_errors & vbCrLf & ex.Message)
         End Try

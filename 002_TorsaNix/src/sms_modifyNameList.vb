@@ -36,12 +36,12 @@ Public Class sms_modifyNameList
 
         NewNameList = strNewListValue
         OldNameList = strOldListValue
-        [params].Add(New Parametro("newNameList", NewNameList))
-        [params].Add(New Parametro("oldNameList", OldNameList))
+        params.Add(New Parametro("newNameList", NewNameList))
+        params.Add(New Parametro("oldNameList", OldNameList))
 
         Dim oNav As XPath.XPathNavigator = Nothing
         Try
-            oNav = Utils.GetXMLNavigator("sms_modifyNameList", [params])
+            oNav = Utils.GetXMLNavigator("sms_modifyNameList", params)
         Catch ex As Exception
             Throw New System.Exception(My.Translates.Messages.Not_save_list_with_error & vbCrLf & ex.Message)
         End Try

@@ -76,13 +76,13 @@ Public Class sms_send
         ' The Nothing default is 0 for Integer, which means no scheduling and no programar
         ' parameter.
         WaitMinutes = iProgramar
-        [params].Add(New Parametro("sms", Sms))
-        [params].Add(New Parametro("sms_to", Sms_to))
-        [params].Add(New Parametro("remite", Remite))
-        [params].Add(New Parametro("ip", Ip))
-        [params].Add(New Parametro("unicode", IIf(bUnicode, "s", "n")))
+        params.Add(New Parametro("sms", Sms))
+        params.Add(New Parametro("sms_to", Sms_to))
+        params.Add(New Parametro("remite", Remite))
+        params.Add(New Parametro("ip", Ip))
+        params.Add(New Parametro("unicode", IIf(bUnicode, "s", "n")))
         If WaitMinutes > 0 Then
-            [params].Add(New Parametro("programar", WaitMinutes))
+            params.Add(New Parametro("programar", WaitMinutes))
             ' The phone number is checked only for scheduled sends, and the throw happens
             ' before any request is made.
             If Not Utils.IsTfnoNumberCorrect(Sms_to) Then
@@ -92,18 +92,18 @@ Public Class sms_send
         ' POST yields an XmlNodeList and GET an XPathNavigator. Both go through
         ' GetCommonValues and the single Done check below.
         If bByPostMethod Then
-            Dim oNav As Xml.XmlNodeList = Nothing
+            Dim xmlNodos As Xml.XmlNodeList = Nothing
             Try
-                oNav = Utils.GetXMLRequestPOSTMethod("sms_send", [params])
+                xmlNodos = Utils.GetXMLRequestPOSTMethod("sms_send", params)
             Catch ex As Exception
                 Throw New System.Exception(My.Translates.Messages.SMS_not_send_with_errors & vbCrLf & ex.Message)
             End Try
-            Call GetCommonValues(oNav)
+            Call GetCommonValues(xmlNodos)
 
         Else
             Dim oNav As XPath.XPathNavigator = Nothing
             Try
-                oNav = Utils.GetXMLNavigator("sms_send", [params])
+                oNav = Utils.GetXMLNavigator("sms_send", params)
             Catch ex As Exception
                 Throw New System.Exception(My.Translates.Messages.SMS_not_send_with_errors & vbCrLf & ex.Message)
             End Try

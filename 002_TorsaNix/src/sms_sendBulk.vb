@@ -90,43 +90,43 @@ Public Class sms_sendBulk
         Remite = strRemitente
         Ip = strIpValue
         WaitMinutes = iProgramar
-        [params].Add(New Parametro("sms", Sms))
-        [params].Add(New Parametro("unicode", IIf(bUnicode, "s", "n")))
+        params.Add(New Parametro("sms", Sms))
+        params.Add(New Parametro("unicode", IIf(bUnicode, "s", "n")))
         ' "600,700" becomes sms_to[0]=600 and sms_to[1]=700. An empty Sms_to still produces
         ' one empty sms_to[0].
-        For i As Integer = 1 To Sms_to.Split(Char.Parse(",")).Length
-            [params].Add(New Parametro("sms_to[" & i - 1 & "]", Sms_to.Split(Char.Parse(","))(i - 1)))
+        For i As Integer = 1 To Sms_to.Split(Char.Parse(K_strSeparatorDestinatarios)).Length
+            params.Add(New Parametro("sms_to[" & i - 1 & "]", Sms_to.Split(Char.Parse(K_strSeparatorDestinatarios))(i - 1)))
             ' Checks only the number just added, and only for scheduled sends. Any bad number
             ' stops the call before a request is made.
-            If WaitMinutes > 0 AndAlso Not Utils.IsTfnoNumberCorrect([params].Item([params].Count - 1).Value) Then
+            If WaitMinutes > 0 AndAlso Not Utils.IsTfnoNumberCorrect(params.Item(params.Count - 1).Value) Then
                 Throw New System.Exception(My.Translates.ErrorsAPI.ErrorsAPI.ERROR_SEND_SMS_PARAM_PHONE_)
 
             End If
 
         Next
-        [params].Add(New Parametro("sms_n_msgs", Sms_n_msgs))
-        [params].Add(New Parametro("remite", Remite))
-        [params].Add(New Parametro("ip", Ip))
+        params.Add(New Parametro("sms_n_msgs", Sms_n_msgs))
+        params.Add(New Parametro("remite", Remite))
+        params.Add(New Parametro("ip", Ip))
         If WaitMinutes > 0 Then
-            [params].Add(New Parametro("programar", WaitMinutes))
+            params.Add(New Parametro("programar", WaitMinutes))
         End If
         If bByPostMethod Then
-            Dim oNav As Xml.XmlNodeList = Nothing
+            Dim xmlNodos As Xml.XmlNodeList = Nothing
             Try
-                oNav = Utils.GetXMLRequestPOSTMethod("sms_sendBulk", [params])
+                xmlNodos = Utils.GetXMLRequestPOSTMethod("sms_sendBulk", params)
             Catch ex As Exception
                 Throw New System.Exception(My.Translates.Messages.SMS_not_send_with_errors & vbCrLf & ex.Message)
             End Try
-            Call GetCommonValues(oNav)
+            Call GetCommonValues(xmlNodos)
             ' Enviados is read only when the node is present, in both branches.
-            If Utils.GetNodeInList("enviados", oNav, True) IsNot Nothing Then
-                strEnviados = Utils.GetNodeInList("enviados", oNav, True)
+            If Utils.GetNodeInList("enviados", xmlNodos, True) IsNot Nothing Then
+                strEnviados = Utils.GetNodeInList("enviados", xmlNodos, True)
             End If
 
         Else
             Dim oNav As XPath.XPathNavigator = Nothing
             Try
-                oNav = Utils.GetXMLNavigator("sms_sendBulk", [params])
+                oNav = Utils.GetXMLNavigator("sms_sendBulk", params)
             Catch ex As Exception
                 Throw New System.Exception(My.Translates.Messages.SMS_not_send_with_errors & vbCrLf & ex.Message)
             End Try

@@ -84,17 +84,17 @@ Public Class sms_sendFilePush
         File = Utils.GetEncodedFile(strPathFile)
         NameFile = strFileName
         Ip = strIpValue
-        [params].Add(New Parametro("remite", Remite))
-        [params].Add(New Parametro("sms_to", Sms_to))
-        [params].Add(New Parametro("text", Text))
-        [params].Add(New Parametro("nameFile", NameFile))
-        [params].Add(New Parametro("file", File))
-        [params].Add(New Parametro("ip", Ip))
-        [params].Add(New Parametro("unicode", IIf(bUnicode, "s", "n")))
+        params.Add(New Parametro("remite", Remite))
+        params.Add(New Parametro("sms_to", Sms_to))
+        params.Add(New Parametro("text", Text))
+        params.Add(New Parametro("nameFile", NameFile))
+        params.Add(New Parametro("file", File))
+        params.Add(New Parametro("ip", Ip))
+        params.Add(New Parametro("unicode", IIf(bUnicode, "s", "n")))
 
-        Dim oNav As Xml.XmlNodeList = Nothing
+        Dim xmlNodos As Xml.XmlNodeList = Nothing
         Try
-            oNav = Utils.GetXMLRequestPOSTMethod("sms_sendFilePush", [params])
+            xmlNodos = Utils.GetXMLRequestPOSTMethod("sms_sendFilePush", params)
         Catch ex As Exception
             ' The service's translated error is used when one exists, otherwise the exception
             ' text. IIf evaluates both branches, so ErrxTranslated(True) runs even when the
@@ -102,7 +102,7 @@ Public Class sms_sendFilePush
             Throw New System.Exception(My.Translates.Messages.SMS_not_send_with_errors & _
                                        IIf(ErrxTranslated(True) = Nothing, vbCrLf & ex.Message, ErrxTranslated(True)))
         End Try
-        Call GetCommonValues(oNav)
+        Call GetCommonValues(xmlNodos)
 
         ' Done is checked only after GetCommonValues has read the POST response.
         If Not Done Then
