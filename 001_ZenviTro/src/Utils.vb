@@ -59,16 +59,16 @@ Module Utils
   ''' value is missing.
   ''' </summary>
   Friend Function WhoAutoConnect() As String
-    Dim keyUser As RegistryKey = Registry.CurrentUser.OpenSubKey(k_Registry, False)
+    Dim key As RegistryKey = Registry.CurrentUser.OpenSubKey(k_Registry, False)
     Try
-      Return CType(keyUser.GetValue("WhoAutoConnect"), String)
+      Return CType(key.GetValue("WhoAutoConnect"), String)
 
     Catch ex As Exception
       Return Nothing
 
     Finally
-      If keyUser IsNot Nothing Then
-        keyUser.Close()
+      If key IsNot Nothing Then
+        key.Close()
       End If
     End Try
   End Function
@@ -78,16 +78,16 @@ Module Utils
   ''' </summary>
   Friend Function WhoWasLastLogin() As String
 
-    Dim keyUser As RegistryKey = Registry.CurrentUser.OpenSubKey(k_Registry, False)
+    Dim key As RegistryKey = Registry.CurrentUser.OpenSubKey(k_Registry, False)
     Try
-      Return CType(keyUser.GetValue("LastLogin"), String)
+      Return CType(key.GetValue("LastLogin"), String)
 
     Catch ex As Exception
       Return Nothing
 
     Finally
-      If keyUser IsNot Nothing Then
-        keyUser.Close()
+      If key IsNot Nothing Then
+        key.Close()
       End If
     End Try
   End Function
@@ -417,8 +417,6 @@ Module Utils
   End Sub
 
   Friend Function SearchByTagItemAtLv(ByVal lv As ListViewDrawed, ByVal oTag As Object) As ListViewItem
-    Dim oRes As ListViewItem = Nothing
-
     For Each item As ListViewItem In lv.Items
       Try
         ' This is a late-bound value comparison. When the two tags cannot be compared it throws,
@@ -440,7 +438,7 @@ Module Utils
       End Try
     Next
 
-    Return oRes
+    Return Nothing
   End Function
 #End Region
 
@@ -585,12 +583,12 @@ Module Utils
       strMonth = UCase(strMonth.Chars(0)) & strMonth.Substring(1)
     End If
 
-    Dim strDate As String = GalicianDaysWeek(dDate.DayOfWeek)
+    Dim strDayOfWeek As String = GalicianDaysWeek(dDate.DayOfWeek)
     If bDayWithCaps Then
-      strDate = UCase(strDate.Chars(0)) & strDate.Substring(1)
+      strDayOfWeek = UCase(strDayOfWeek.Chars(0)) & strDayOfWeek.Substring(1)
     End If
 
-    Return strDate & ", " & dDate.Day & " de " & strMonth & " de " & dDate.Year
+    Return strDayOfWeek & ", " & dDate.Day & " de " & strMonth & " de " & dDate.Year
   End Function
 
 #End Region

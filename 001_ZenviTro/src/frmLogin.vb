@@ -99,8 +99,8 @@ Public Class frmLogin
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
     End Sub
 
-    Public Overloads Function Show(ByVal bAlloAutoConnectValue As Boolean) As TorsaNix.sms_Login
-        bAllowAutoConnect = bAlloAutoConnectValue
+    Public Overloads Function Show(ByVal bAllowAutoConnectValue As Boolean) As TorsaNix.sms_Login
+        bAllowAutoConnect = bAllowAutoConnectValue
 
         ' Only Galician and Spanish UI cultures preselect a language. Any other culture leaves
         ' cbIdioma unchanged.
@@ -183,11 +183,11 @@ Public Class frmLogin
     End Sub
 
     Private Sub cbUsers_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbUsers.TextChanged
-        Dim sCode As String = Nothing
+        Dim sLanguage As String = Nothing
 
-        Utils.ReadLoginRegistry(cbUsers.Text, txPass.Text, sCode, chkVerifyNewVerion.Checked)
+        Utils.ReadLoginRegistry(cbUsers.Text, txPass.Text, sLanguage, chkVerifyNewVerion.Checked)
         ' An empty stored language falls back to "Castellano".
-        cbIdioma.Text = CStr(IIf(sCode = Nothing, "Castellano", sCode))
+        cbIdioma.Text = CStr(IIf(sLanguage = Nothing, "Castellano", sLanguage))
         chkAutoConnect.Checked = (Utils.Desencripta(Utils.WhoAutoConnect) = cbUsers.Text)
         chkRemember.Checked = (txPass.Text <> Nothing)
         ' An empty user name turns off saving, which also disables gbChecks.

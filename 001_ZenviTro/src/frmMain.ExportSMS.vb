@@ -35,18 +35,18 @@ Partial Public Class frmMain
                 ' two threads at once corrupts the drawing library.
                 If Me.Invoke(New Func(Of DialogResult)(AddressOf frmD.ShowDialog)) = Windows.Forms.DialogResult.Cancel Then Throw New Exception(My.Resources.Messages.Operation_cancelled)
 
-                Dim sType As Boolean = frmD.GetCheckedRadioButton
+                Dim bTabular As Boolean = frmD.GetCheckedRadioButton
 
                 ' Each SMS adds three progress steps in the tabular layout and six in the card
                 ' layout, plus three steps before the loop. For example, 10 messages give 10 * 3 +
                 ' 3 = 33 steps tabular, or 10 * 6 + 3 = 63 steps as cards.
-                prProgress.Start(New Object() {My.Resources.Messages.Exportando_SMS_a_ & "Excel...", (lstSMSSend.Count * IIf(sType, 3, 6)) + 3})
+                prProgress.Start(New Object() {My.Resources.Messages.Exportando_SMS_a_ & "Excel...", (lstSMSSend.Count * IIf(bTabular, 3, 6)) + 3})
 
-                xlWhenProgressBar = Utils.Excel()
+                xlExportApp = Utils.Excel()
                 ' If Excel cannot be obtained, nothing is reported. Finally still stops the
                 ' progress display.
-                If xlWhenProgressBar Is Nothing Then Return
-                Dim xlBook As Object = xlWhenProgressBar.Workbooks.Add
+                If xlExportApp Is Nothing Then Return
+                Dim xlBook As Object = xlExportApp.Workbooks.Add
                 Dim xlSheet As Object = xlBook.Sheets(1)
                 Dim intRow As Integer = 0
 
@@ -66,7 +66,7 @@ Partial Public Class frmMain
 
                 AddAtFrmProgressValue(1, -1, -1)
 
-                With xlWhenProgressBar
+                With xlExportApp
                     .Visible = False
                     .DisplayAlerts = False
                     ' Selecting all cells sets Tahoma 9 as the default. Later ranges override only
@@ -79,7 +79,7 @@ Partial Public Class frmMain
 
                     intRow = 1
                     'Create Titles
-                    If sType = True Then
+                    If bTabular = True Then
                         .Range("B1").Value = My.Resources.Forms.Column_Date
                         .Range("C1").Value = My.Resources.Forms.Column_Time
                         .Range("D1").Value = My.Resources.Forms.Column_From
@@ -93,7 +93,7 @@ Partial Public Class frmMain
 
                     'Create SMS's
                     For Each sms As SMS In lstSMSSend
-                        If sType = True Then
+                        If bTabular = True Then
                             ' Selecting the cell first anchors the inserted picture at that cell.
                             .Range("A" & intRow).Select()
                             ' A scheduled message (DateTimeProgrammed set) always gets the
@@ -209,7 +209,7 @@ Partial Public Class frmMain
                     'Export to horizontal page and set margins to centimeters
                     With .ActiveSheet.PageSetup
                         ' Only the tabular layout has a title row to repeat on each printed page.
-                        .PrintTitleRows = IIf(sType, "$1:$1", Nothing)
+                        .PrintTitleRows = IIf(bTabular, "$1:$1", Nothing)
                         .LeftHeader = "Histórico de SMS (" + Utils.TranslateDate(Now, False, False) + " " + Now.ToShortTimeString + ")"
                         .RightHeader = "&P"
                         .LeftMargin = 42.5        '1.5cm
@@ -225,7 +225,7 @@ Partial Public Class frmMain
                         .FitToPagesTall = False
                     End With
 
-                    If Not sType Then
+                    If Not bTabular Then
                         .visible = True
                         .Cells.EntireColumn.AutoFit
                         With .Columns("B:B")
@@ -286,7 +286,7 @@ Partial Public Class frmMain
                     Try
                         ' If Excel cannot be shown, the workbook is closed without saving and the
                         ' error is reported.
-                        xlWhenProgressBar.visible = True
+                        xlExportApp.visible = True
 
                         If prProgress IsNot Nothing Then prProgress.Abort()
                         Me.Invoke(New Action(Of String)(AddressOf Utils.ShowInformation), My.Resources.Messages.Export_data_OK)
@@ -302,8 +302,8 @@ Partial Public Class frmMain
                 xlBook = Nothing
                 ' Restore alerts for the user's Excel session. Dropping the references and
                 ' collecting lets the COM objects be released.
-                xlWhenProgressBar.DisplayAlerts = True
-                xlWhenProgressBar = Nothing
+                xlExportApp.DisplayAlerts = True
+                xlExportApp = Nothing
                 GC.Collect()
                 ' Return skips the file write below, which serves only the text export.
                 Return
@@ -311,26 +311,26 @@ Partial Public Class frmMain
                 ' The text export uses one progress step per message.
                 prProgress.Start(New Object() {My.Resources.Messages.Exportando_SMS_a_ & My.Resources.Messages.Archivo, lstSMSSend.Count})
 
-                Dim sText As String
+                Dim sSeparator As String
                 ' A "txt" extension gets tab-separated fields. Any other extension that is not
                 ' "xls" gets semicolons.
-                sText = IIf(sFileExtension = "txt", vbTab, ";")
+                sSeparator = IIf(sFileExtension = "txt", vbTab, ";")
                 ' The header has the same six fields, in the same order, as each message line
                 ' below.
-                sTextExcel = My.Resources.Forms.Column_Date & sText & _
-                              My.Resources.Forms.Column_Time & sText & _
-                              My.Resources.Forms.Column_From & sText & _
-                              My.Resources.Forms.Column_Recipients & sText & _
-                              My.Resources.Forms.Column_Text & sText & _
+                sTextExcel = My.Resources.Forms.Column_Date & sSeparator & _
+                              My.Resources.Forms.Column_Time & sSeparator & _
+                              My.Resources.Forms.Column_From & sSeparator & _
+                              My.Resources.Forms.Column_Recipients & sSeparator & _
+                              My.Resources.Forms.Column_Text & sSeparator & _
                               My.Resources.Forms.Column_State & vbCrLf
                 'Create SMS's
                 For Each sms As SMS In lstSMSSend
                     AddAtFrmProgressValue(1, -1, -1)
-                    sTextExcel &= Utils.TranslateDate(sms.DateSend, False, False) & sText & _
-                                sms.TimeSend.ToString & sText & _
-                                sms.From & sText & _
-                                sms.Destinatario.ToString & sText & _
-                                sms.Text.Replace(vbCr, Nothing).Replace(vbLf, Nothing) & sText & _
+                    sTextExcel &= Utils.TranslateDate(sms.DateSend, False, False) & sSeparator & _
+                                sms.TimeSend.ToString & sSeparator & _
+                                sms.From & sSeparator & _
+                                sms.Destinatario.ToString & sSeparator & _
+                                sms.Text.Replace(vbCr, Nothing).Replace(vbLf, Nothing) & sSeparator & _
                                 IIf(sms.Status = Nothing, My.Resources.Messages.Sent, My.Resources.Messages.Err & " (" & sms.Status & ")") & sNewLine
                 Next
 
@@ -348,8 +348,8 @@ Partial Public Class frmMain
             ' Errors outside the inner Try blocks are written to the console and, but for a
             ' cancel, shown; a hidden Excel is closed.
             Console.WriteLine(ex.Message)
-            If xlWhenProgressBar IsNot Nothing Then xlWhenProgressBar.Quit()
-            xlWhenProgressBar = Nothing
+            If xlExportApp IsNot Nothing Then xlExportApp.Quit()
+            xlExportApp = Nothing
             If ex.Message <> My.Resources.Messages.Operation_cancelled Then Me.Invoke(New Action(Of String)(AddressOf Utils.ShowCritical), My.Resources.Messages.Operation_not_executed_with_errors & vbCrLf & ex.Message)
         Finally
             If prProgress IsNot Nothing Then prProgress.Abort()

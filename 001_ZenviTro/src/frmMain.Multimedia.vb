@@ -28,8 +28,8 @@ Partial Public Class frmMain
         UiUtils.Form.Form.ChangeColumnsLvText(Me, Nothing, scMultimedia.Panel2)
         SetWorkingWith(eWith.Images)
         txTextMultimedia_TextChanged(txTextMultimedia, e)
-        thFoldersImages = NewThread(AddressOf LoadRootFolders)
-        thFoldersImages.Start(Nothing)
+        thFolders = NewThread(AddressOf LoadRootFolders)
+        thFolders.Start(Nothing)
     End Sub
 
     ''' <summary>
@@ -93,9 +93,9 @@ Partial Public Class frmMain
         If e.Node.Nodes.Count <> 1 OrElse e.Node.Nodes(0).Tag IsNot Nothing Then Return
         e.Node.Nodes.Clear()
         ' The thread before only posts its nodes, so it ends without the window.
-        If thFoldersImages IsNot Nothing Then thFoldersImages.Join()
-        thFoldersImages = NewThread(AddressOf LoadFolders)
-        thFoldersImages.Start(e.Node)
+        If thFolders IsNot Nothing Then thFolders.Join()
+        thFolders = NewThread(AddressOf LoadFolders)
+        thFolders.Start(e.Node)
     End Sub
 
     ''' <summary>

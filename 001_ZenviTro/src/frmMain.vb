@@ -101,7 +101,7 @@ Partial Public Class frmMain
     ''' type fails at run time, not at compile time, and such calls only compile with Option Strict
     ''' Off.
     ''' </summary>
-    Private xlWhenProgressBar As Object
+    Private xlExportApp As Object
     Private workingWith As eWith
 
     Private ptLast As Drawing.Point
@@ -128,7 +128,7 @@ Partial Public Class frmMain
     Private thFoldersSounds As Thread
     Private thFilesSounds As Thread
     Private thFilesGames As Thread
-    Private thFoldersImages As Thread
+    Private thFolders As Thread
     Private thFilesImages As Thread
 
 
