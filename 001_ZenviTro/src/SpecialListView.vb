@@ -94,13 +94,12 @@ Public Class SpecialListView
     Public Sub ClearItems()
 
         ttImage.RemoveAll()
-        ' Disposing a panel takes it out of the list, with its labels and picture.
+        ' Disposing a panel takes it out of the list, with its labels and picture; the designer's
+        ' sample panels go too.
         Do While Me.Controls.Count > 0
             Me.Controls(0).Dispose()
         Loop
-        Me.Controls.Clear()
-        ' The next item starts again at the top. Clearing also removes the designer's sample
-        ' panels.
+        ' The next item starts again at the top.
         Me.iTopPanel = 0
         Me.ctrlLastSelected = Nothing
 

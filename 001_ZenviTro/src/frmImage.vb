@@ -131,17 +131,13 @@ Public Class frmImage
         'Restaura la imagen original, lo cual significa regresar a la imagen origen PERO MANTENIENDO EL TAMAÑO
         Dim imAux As Image = Nothing
 
-        ' The memory copy is used when the file is gone or is not an image. Otherwise the picture
-        ' is reloaded from disk and cloned, so the file lock is released by the Dispose below.
-        If IO.File.Exists(fiOrigin.FullName) = False AndAlso imOrigin IsNot Nothing Then
+        ' The picture is reloaded from disk and cloned, so the file lock is released by the Dispose
+        ' below. The memory copy is used when the file is gone or is not an image.
+        Try
+            imAux = Image.FromFile(fiOrigin.FullName)
+        Catch ex As Exception
             imAux = imOrigin.Clone
-        Else
-            Try
-                imAux = Image.FromFile(fiOrigin.FullName)
-            Catch ex As Exception
-                imAux = imOrigin.Clone
-            End Try
-        End If
+        End Try
         'TamañoSalida = window size -2
         sz = New Size(pnImage.Width - 2, pnImage.Height - 2)
         ' The current displayed size is kept, so Restore does not change the zoom frame.
